@@ -1,0 +1,7 @@
+namespace AxVSFlex8L
+{
+    /// <summary>
+    /// e.position set by a handler is returned to the control.
+    /// </summary>
+    public delegate void _IVSFlexGridEvents_BeforeMoveRowEventHandler(object sender, _IVSFlexGridEvents_BeforeMoveRowEvent e);
+}

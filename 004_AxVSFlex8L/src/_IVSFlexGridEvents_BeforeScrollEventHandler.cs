@@ -1,0 +1,7 @@
+namespace AxVSFlex8L
+{
+    /// <summary>
+    /// Only e.cancel is returned to the control.
+    /// </summary>
+    public delegate void _IVSFlexGridEvents_BeforeScrollEventHandler(object sender, _IVSFlexGridEvents_BeforeScrollEvent e);
+}

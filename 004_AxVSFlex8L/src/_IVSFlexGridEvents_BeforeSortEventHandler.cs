@@ -1,0 +1,7 @@
+namespace AxVSFlex8L
+{
+    /// <summary>
+    /// e.order set by a handler is returned to the control.
+    /// </summary>
+    public delegate void _IVSFlexGridEvents_BeforeSortEventHandler(object sender, _IVSFlexGridEvents_BeforeSortEvent e);
+}

@@ -1,0 +1,7 @@
+namespace AxVSFlex8L
+{
+    /// <summary>
+    /// Nothing set on e is returned to the control.
+    /// </summary>
+    public delegate void _IVSFlexGridEvents_CellChangedEventHandler(object sender, _IVSFlexGridEvents_CellChangedEvent e);
+}

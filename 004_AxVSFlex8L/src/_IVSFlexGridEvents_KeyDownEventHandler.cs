@@ -1,0 +1,7 @@
+namespace AxVSFlex8L
+{
+    /// <summary>
+    /// Only e.keyCode is returned to the control.
+    /// </summary>
+    public delegate void _IVSFlexGridEvents_KeyDownEventHandler(object sender, _IVSFlexGridEvents_KeyDownEvent e);
+}

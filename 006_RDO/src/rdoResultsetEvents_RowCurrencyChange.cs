@@ -1,0 +1,12 @@
+using System;
+using System.Runtime.InteropServices;
+
+namespace RDO
+{
+	/// <summary>
+	/// Matches the parameterless RowCurrencyChange event, so handlers receive no data.
+	/// </summary>
+	[System.Runtime.InteropServices.ComVisible(false)]
+	[System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
+	public delegate void rdoResultsetEvents_RowCurrencyChangeEventHandler();
+}

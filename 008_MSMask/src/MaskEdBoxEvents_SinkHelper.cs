@@ -7,28 +7,6 @@ using System.Runtime.InteropServices;
 namespace MSMask
 {
 	#region MaskEdBoxEvents_SinkHelper
-	#region Event Handler Delegates
-	/// <summary>
-	/// These delegates follow the control's event signatures. Ref parameters let a handler write
-	/// values back to the control, for example by changing Effect in OLEDragOver or KeyAscii in
-	/// KeyPress.
-	/// </summary>
-	public delegate void MaskEdBoxEvents_OLEDragDropEventHandler(ref DataObject Data, ref int Effect, ref short Button, ref short Shift, ref Single x, ref Single y);
-	public delegate void MaskEdBoxEvents_OLEDragOverEventHandler(ref DataObject Data, ref int Effect, ref short Button, ref short Shift, ref Single x, ref Single y, ref short State);
-	public delegate void MaskEdBoxEvents_OLECompleteDragEventHandler(ref int Effect);
-	public delegate void MaskEdBoxEvents_OLESetDataEventHandler(ref DataObject Data, ref short DataFormat);
-	public delegate void MaskEdBoxEvents_OLEGiveFeedbackEventHandler(ref int Effect, ref bool DefaultCursors);
-	public delegate void MaskEdBoxEvents_OLEStartDragEventHandler(ref DataObject Data, ref int AllowedEffects);
-	/// <summary>
-	/// KeyUp and KeyDown take the key code and shift state by value, so the control never sees a
-	/// handler's changes to them.
-	/// </summary>
-	public delegate void MaskEdBoxEvents_KeyUpEventHandler(short KeyCode, short Shift);
-	public delegate void MaskEdBoxEvents_KeyPressEventHandler(ref short KeyAscii);
-	public delegate void MaskEdBoxEvents_KeyDownEventHandler(short KeyCode, short Shift);
-	public delegate void MaskEdBoxEvents_ValidationErrorEventHandler(ref string InvalidText, ref short StartPosition);
-	public delegate void MaskEdBoxEvents_ChangeEventHandler();
-	#endregion
 
 	/// <summary>
 	/// ClassInterfaceType.None exposes only the MaskEdBoxEvents interface to COM, and the

@@ -29,15 +29,12 @@ namespace StdFormat
 	/// <summary>
 	/// Managed-only delegates used by the event wrapper. They are hidden from COM.
 	/// </summary>
-	[TypeLibType(TypeLibTypeFlags.FHidden )]
 	[ComVisible(false)]
 	public delegate void IStdDataFormatEvents_ChangedEventHandler();
 
-	[TypeLibType(TypeLibTypeFlags.FHidden )]
 	[ComVisible(false)]
 	public delegate void IStdDataFormatEvents_FormatEventHandler([In, MarshalAs(UnmanagedType.Interface)] StdDataValue DataValue);
 
-	[TypeLibType(TypeLibTypeFlags.FHidden )]
 	[ComVisible(false)]
 	public delegate void IStdDataFormatEvents_UnFormatEventHandler([In, MarshalAs(UnmanagedType.Interface)] StdDataValue DataValue);
 }

@@ -45,5 +45,12 @@ namespace StdFormat
 		[DispId(5)]
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		public virtual extern void set_NullValue([In, MarshalAs(UnmanagedType.Struct)] ref object pvar);
+		/// <summary>
+		/// The events of IStdDataFormatEvents_Event; the runtime joins them to the component's
+		/// connection point through the event provider.
+		/// </summary>
+		public virtual extern event IStdDataFormatEvents_ChangedEventHandler Changed;
+		public virtual extern event IStdDataFormatEvents_FormatEventHandler Format;
+		public virtual extern event IStdDataFormatEvents_UnFormatEventHandler UnFormat;
     };
 }

@@ -167,7 +167,6 @@ namespace RDO
         [return: MarshalAs(UnmanagedType.BStr)]
         string GetClipStrCurrentRow([In, Optional, MarshalAs(UnmanagedType.Struct)] object ColumnDelimiter, [In, Optional, MarshalAs(UnmanagedType.Struct)] object RowDelimiter, [In, Optional, MarshalAs(UnmanagedType.Struct)] object NullExpr);
     }
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisible(false)]
     public delegate void rdoColumnEvents_DataChangedEventHandler();
     /// <summary>
@@ -236,7 +235,6 @@ namespace RDO
         [return: MarshalAs(UnmanagedType.Struct)]
         public virtual extern object GetChunkA([In] int Size);
     }
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void rdoColumnEvents_WillChangeDataEventHandler([MarshalAs(UnmanagedType.Struct)] ref object newvalue, ref bool Cancel);
     /// <summary>

@@ -18,7 +18,7 @@ namespace RDO
     [ComSourceInterfaces("RDO.rdoEnvironmentEvents\0\0")]
     [DefaultMember("rdoConnections")]
     [ComImport]
-    public class rdoEnvironmentClass : _rdoEnvironment, rdoEnvironment, rdoEnvironmentEvents_Event
+    public partial class rdoEnvironmentClass : _rdoEnvironment, rdoEnvironment, rdoEnvironmentEvents_Event
     {
         /// <summary>
         /// Every extern member here has no managed body: with MethodCodeType.Runtime the runtime
@@ -120,15 +120,12 @@ namespace RDO
     /// and ComVisible(false) keeps them out of any exported type library.
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void rdoEnvironmentEvents_BeginTransEventHandler();
 
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void rdoEnvironmentEvents_CommitTransEventHandler();
 
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void rdoEnvironmentEvents_RollbackTransEventHandler();
 
     /// <summary>

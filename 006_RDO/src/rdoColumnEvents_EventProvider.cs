@@ -154,7 +154,7 @@ namespace RDO
         public void Dispose()
         {
             // SuppressFinalize keeps the runtime from calling Finalize again.
-            Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             GC.SuppressFinalize(this);
         }
     }

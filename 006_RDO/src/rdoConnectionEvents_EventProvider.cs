@@ -396,7 +396,7 @@ namespace RDO
         public void Dispose()
         {
             // Finalize runs now, and SuppressFinalize stops the runtime calling it again.
-            Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             GC.SuppressFinalize(this);
         }
     }

@@ -95,7 +95,7 @@ namespace RDO
         public void Dispose()
         {
             // SuppressFinalize stops the finalizer from running again after this call.
-            Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             GC.SuppressFinalize(this);
         }
     }

@@ -218,7 +218,7 @@ namespace RDO
         {
             // Runs the finalization logic now; SuppressFinalize then keeps the runtime from
             // running it again.
-            Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             GC.SuppressFinalize(this);
         }
     }

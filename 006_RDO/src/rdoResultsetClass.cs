@@ -13,7 +13,7 @@ namespace RDO
 	[System.Runtime.InteropServices.ClassInterfaceAttribute((short)0)]
 	[System.Runtime.InteropServices.ComSourceInterfacesAttribute("RDO.rdoResultsetEvents\0\0")]
 	[System.Runtime.InteropServices.ComImportAttribute()]
-	public class rdoResultsetClass : _rdoResultset, rdoResultset, rdoResultsetEvents_Event
+	public partial class rdoResultsetClass : _rdoResultset, rdoResultset, rdoResultsetEvents_Event
 	{
 		// 
 		// The interface methods.

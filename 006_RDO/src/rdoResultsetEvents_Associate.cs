@@ -8,6 +8,5 @@ namespace RDO
 	/// to match Associate.
 	/// </summary>
 	[System.Runtime.InteropServices.ComVisible(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
 	public delegate void rdoResultsetEvents_AssociateEventHandler();
 }

@@ -7,6 +7,5 @@ namespace RDO
 	/// Matches the parameterless RowCurrencyChange event, so handlers receive no data.
 	/// </summary>
 	[System.Runtime.InteropServices.ComVisible(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
 	public delegate void rdoResultsetEvents_RowCurrencyChangeEventHandler();
 }

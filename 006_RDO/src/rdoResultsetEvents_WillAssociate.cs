@@ -8,7 +8,6 @@ namespace RDO
 	/// cannot bind.
 	/// </summary>
 	[System.Runtime.InteropServices.ComVisible(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
 	public delegate void rdoResultsetEvents_WillAssociateEventHandler(
 		[System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] 
 		rdoConnection Connection, 

@@ -7,6 +7,5 @@ namespace RDO
 	/// The handler writes back through Cancel, and that value is returned to the event source.
 	/// </summary>
 	[System.Runtime.InteropServices.ComVisible(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
 	public delegate void rdoResultsetEvents_WillDissociateEventHandler(ref bool Cancel);
 }

@@ -7,7 +7,6 @@ namespace RDO
 	/// ReturnCode is a ref short so a handler can change it.
 	/// </summary>
 	[System.Runtime.InteropServices.ComVisible(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
 	public delegate void rdoResultsetEvents_WillUpdateRowsEventHandler(
 		ref short ReturnCode);
 }

@@ -9,19 +9,15 @@ namespace ConnectionDesignerRunMode
     /// Both parameters are by ref, so a handler can rewrite the connect string and prompt value
     /// before the connection is attempted.
     /// </summary>
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void rdoConnectionEvents_BeforeConnectEventHandler([MarshalAs(UnmanagedType.BStr)] ref string ConnectString, [MarshalAs(UnmanagedType.Struct)] ref object Prompt);
     
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void rdoConnectionEvents_ConnectEventHandler(bool ErrorOccurred);
     
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void rdoConnectionEvents_DisconnectEventHandler();
     
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void rdoConnectionEvents_QueryCompleteEventHandler([MarshalAs(UnmanagedType.Interface)] RDO.rdoQuery Query, bool ErrorOccurred);
     
@@ -29,14 +25,12 @@ namespace ConnectionDesignerRunMode
     /// Setting Cancel to true from the handler is passed back through the ref argument and decides
     /// whether the timed-out query is abandoned.
     /// </summary>
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void rdoConnectionEvents_QueryTimeoutEventHandler([MarshalAs(UnmanagedType.Interface)] RDO.rdoQuery Query, ref bool Cancel);
     
     /// <summary>
     /// Cancel is by ref here as well, letting a handler stop the query before it runs.
     /// </summary>
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void rdoConnectionEvents_WillExecuteEventHandler([MarshalAs(UnmanagedType.Interface)] RDO.rdoQuery Query, ref bool Cancel);
     

@@ -757,7 +757,7 @@ namespace MSMask
 		public void Dispose()
 		{
 			// The cleanup runs explicitly here.
-			Finalize();
+			typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
 			// SuppressFinalize keeps the finalizer from running the cleanup a second time.
 			GC.SuppressFinalize (this);
 		}

@@ -12,7 +12,7 @@ namespace MSDataReportLib
     /// generated class interface.
     /// </summary>
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
-    public sealed class DMSDataReportEvents_SinkHelper : DMSDataReportEvents
+    public sealed partial class DMSDataReportEvents_SinkHelper : DMSDataReportEvents
     {
         
         /// <summary>
@@ -174,7 +174,6 @@ namespace MSDataReportLib
     /// ComVisible(false): these delegate types exist only for managed subscribers and are never
     /// exposed to COM.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void DMSDataReportEvents_AsyncProgressEventHandler([System.Runtime.InteropServices.In()] MSDataReportLib.AsyncTypeConstants JobType, [System.Runtime.InteropServices.In()] int Cookie, [System.Runtime.InteropServices.In()] int PageCompleted, [System.Runtime.InteropServices.In()] int TotalPages);
     
@@ -216,11 +215,9 @@ namespace MSDataReportLib
     }
     
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     public delegate void DMSDataReportEvents_ErrorEventHandler([System.Runtime.InteropServices.In()] MSDataReportLib.AsyncTypeConstants JobType, [System.Runtime.InteropServices.In()] int Cookie, [System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] MSDataReportLib.RptError ErrObj, [System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.Out()] ref bool ShowError);
     
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     public delegate void DMSDataReportEvents_ProcessingTimeoutEventHandler([System.Runtime.InteropServices.In()] int Seconds, [System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.Out()] ref bool Cancel, [System.Runtime.InteropServices.In()] MSDataReportLib.AsyncTypeConstants JobType, [System.Runtime.InteropServices.In()] int Cookie);
     
     /// <summary>
@@ -232,7 +229,7 @@ namespace MSDataReportLib
     [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(2)))]
     [System.Runtime.InteropServices.GuidAttribute("642AC766-AAB4-11D0-8494-00A0C90DC8A9")]
     [ComImportAttribute()]
-    public class DataReportClass : _DataReport, DataReport, MSDataReportLib.DMSDataReportEvents_Event, _DataReportOld
+    public partial class DataReportClass : _DataReport, DataReport, MSDataReportLib.DMSDataReportEvents_Event, _DataReportOld
     {
         /// <summary>
         /// DispId -552 is the standard AboutBox member. PreserveSig means no HRESULT is turned into

@@ -4,22 +4,7 @@ namespace MSDataReportLib {
     [global::System.Runtime.CompilerServices.CompilerGeneratedAttribute()]
     [global::System.Reflection.Obfuscation(Exclude=true)]
     [global::System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    internal sealed partial class DMSDataReportEvents_SinkHelper : DMSDataReportEvents {
-
-        /// <summary>
-        /// Cookie returned by Advise. Remove passes it to Unadvise to end this sink's connection.
-        /// </summary>
-        public int m_dwCookie;
-
-        /// <summary>
-        /// Each helper has exactly one of the three delegate fields set, the one for the event it
-        /// was advised for.
-        /// </summary>
-        public MSDataReportLib.DMSDataReportEvents_ProcessingTimeoutEventHandler m_ProcessingTimeoutDelegate;
-
-        public MSDataReportLib.DMSDataReportEvents_AsyncProgressEventHandler m_AsyncProgressDelegate;
-
-        public MSDataReportLib.DMSDataReportEvents_ErrorEventHandler m_ErrorDelegate;
+    public sealed partial class DMSDataReportEvents_SinkHelper : DMSDataReportEvents {
     }
 
     /// <summary>
@@ -319,10 +304,4 @@ namespace MSDataReportLib {
 
         event MSDataReportLib.DMSDataReportEvents_ErrorEventHandler Error;
     }
-
-    public delegate void DMSDataReportEvents_ProcessingTimeoutEventHandler();
-
-    public delegate void DMSDataReportEvents_AsyncProgressEventHandler(System.Double dProgressOut, System.Boolean bFinished);
-
-    public delegate void DMSDataReportEvents_ErrorEventHandler(System.Int32 lNumber, System.String strMessage);
 }

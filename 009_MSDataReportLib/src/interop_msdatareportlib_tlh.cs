@@ -176,8 +176,6 @@ namespace MSDataReportLib
     public interface RptError
     {
         [DispId(0)]
-        [MethodImpl(MethodImplOptions.InternalCall)]
-        [return: MarshalAs(UnmanagedType.BStr)]
         string Description
         {
             [DispId(0)]

@@ -13,7 +13,7 @@ namespace VSFlex8L
     [Guid("619E6B8D-81FA-42F8-A859-9B06EF8D81D1")]
     [TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual)]
     [ComImport]
-    public interface IVSFlexGrid
+    public partial interface IVSFlexGrid
     {
         /// <summary>
         /// -552 is the standard OLE dispatch ID for an About box. Hosts that look for that ID can

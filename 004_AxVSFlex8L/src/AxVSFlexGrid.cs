@@ -160,6 +160,64 @@ namespace AxVSFlex8L
         private System.EventHandler AxHost_OLEDragLeaveEvent;
         
         private System.EventHandler AxHost_OLEDragOverEvent;
+
+        /// <summary>
+        /// The grid's events, raised by the RaiseOn methods that the event multicaster calls.
+        /// </summary>
+        public event System.EventHandler EndAutoSearch;
+        public event System.EventHandler StartAutoSearch;
+        public event _IVSFlexGridEvents_ComboCloseUpEventHandler ComboCloseUp;
+        public event _IVSFlexGridEvents_ComboDropDownEventHandler ComboDropDown;
+        public event _IVSFlexGridEvents_SetupEditStyleEventHandler SetupEditStyle;
+        public event _IVSFlexGridEvents_SetupEditWindowEventHandler SetupEditWindow;
+        public event _IVSFlexGridEvents_AfterMoveRowEventHandler AfterMoveRow;
+        public event _IVSFlexGridEvents_BeforeMoveRowEventHandler BeforeMoveRow;
+        public event _IVSFlexGridEvents_CellChangedEventHandler CellChanged;
+        public event _IVSFlexGridEvents_OLESetCustomDataObjectEventHandler OLESetCustomDataObject;
+        public event _IVSFlexGridEvents_OLEDragDropEventHandler OLEDragDrop;
+        public event _IVSFlexGridEvents_OLEDragOverEventHandler OLEDragOver;
+        public event _IVSFlexGridEvents_OLECompleteDragEventHandler OLECompleteDrag;
+        public event _IVSFlexGridEvents_OLESetDataEventHandler OLESetData;
+        public event _IVSFlexGridEvents_OLEGiveFeedbackEventHandler OLEGiveFeedback;
+        public event _IVSFlexGridEvents_OLEStartDragEventHandler OLEStartDrag;
+        public event System.EventHandler AfterUserFreeze;
+        public event _IVSFlexGridEvents_BeforeScrollTipEventHandler BeforeScrollTip;
+        public event _IVSFlexGridEvents_CellButtonClickEventHandler CellButtonClick;
+        public event _IVSFlexGridEvents_ErrorEventHandler Error;
+        public event _IVSFlexGridEvents_DrawCellEventHandler DrawCell;
+        public event _IVSFlexGridEvents_StartPageEventHandler StartPage;
+        public event _IVSFlexGridEvents_GetHeaderRowEventHandler GetHeaderRow;
+        public event _IVSFlexGridEvents_BeforePageBreakEventHandler BeforePageBreak;
+        public event System.EventHandler ChangeEdit;
+        public event _IVSFlexGridEvents_KeyUpEditEventHandler KeyUpEdit;
+        public event _IVSFlexGridEvents_KeyDownEditEventHandler KeyDownEdit;
+        public event _IVSFlexGridEvents_KeyPressEditEventHandler KeyPressEdit;
+        public event _IVSFlexGridEvents_AfterEditEventHandler AfterEdit;
+        public event _IVSFlexGridEvents_ValidateEditEventHandler ValidateEdit;
+        public event _IVSFlexGridEvents_StartEditEventHandler StartEdit;
+        public event _IVSFlexGridEvents_BeforeEditEventHandler BeforeEdit;
+        public event _IVSFlexGridEvents_AfterCollapseEventHandler AfterCollapse;
+        public event _IVSFlexGridEvents_BeforeCollapseEventHandler BeforeCollapse;
+        public event _IVSFlexGridEvents_AfterUserResizeEventHandler AfterUserResize;
+        public event _IVSFlexGridEvents_BeforeUserResizeEventHandler BeforeUserResize;
+        public event _IVSFlexGridEvents_AfterMoveColumnEventHandler AfterMoveColumn;
+        public event _IVSFlexGridEvents_BeforeMoveColumnEventHandler BeforeMoveColumn;
+        public event _IVSFlexGridEvents_AfterSortEventHandler AfterSort;
+        public event _IVSFlexGridEvents_BeforeSortEventHandler BeforeSort;
+        public event _IVSFlexGridEvents_CompareEventHandler Compare;
+        public event _IVSFlexGridEvents_AfterScrollEventHandler AfterScroll;
+        public event _IVSFlexGridEvents_BeforeScrollEventHandler BeforeScroll;
+        public event _IVSFlexGridEvents_AfterSelChangeEventHandler AfterSelChange;
+        public event _IVSFlexGridEvents_BeforeSelChangeEventHandler BeforeSelChange;
+        public event _IVSFlexGridEvents_AfterRowColChangeEventHandler AfterRowColChange;
+        public event _IVSFlexGridEvents_BeforeRowColChangeEventHandler BeforeRowColChange;
+        public event _IVSFlexGridEvents_BeforeMouseDownEventHandler BeforeMouseDown;
+        public event System.EventHandler LeaveCell;
+        public event System.EventHandler EnterCell;
+        public event System.EventHandler RowColChange;
+        public event System.EventHandler SelChange;
+        public event System.EventHandler DblClick;
+        public event System.EventHandler ClickEvent;
         
         /// <summary>
         /// The CLSID string passed to AxHost here must be the same as the ClsidAttribute on the

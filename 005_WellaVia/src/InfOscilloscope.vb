@@ -138,4 +138,61 @@ Friend Class InfOscilloscope
 		Me.SSTab1.Font = Microsoft.VisualBasic.Compatibility.VB6.FontChangeSize(Me.SSTab1.Font, CDec(m_strStringRes(141)))
 		Me.txtTitle.Font = Microsoft.VisualBasic.Compatibility.VB6.FontChangeSize(Me.txtTitle.Font, CDec(m_strStringRes(141)))
 	End Sub
+	''' <summary>
+	''' Stores the state of the box that changed in the field that Load reads it from.
+	''' </summary>
+	Private Sub chkHeader_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkHeader.CheckStateChanged
+		If nInitialed = False Then Exit Sub
+		Select Case chkHeader.GetIndex(eventSender)
+			Case 0
+				m_FilePrintOption.OscilloHeader.Title = chkHeader(0).CheckState
+				txtTitle.Enabled = (chkHeader(0).CheckState <> System.Windows.Forms.CheckState.Unchecked)
+			Case 1
+				m_FilePrintOption.OscilloHeader.Type_Renamed = chkHeader(1).CheckState
+			Case 2
+				m_FilePrintOption.OscilloHeader.PrnDate = chkHeader(2).CheckState
+			Case 3
+				m_FilePrintOption.OscilloHeader.FileName = chkHeader(3).CheckState
+		End Select
+	End Sub
+
+	Private Sub chkFooter_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkFooter.CheckStateChanged
+		If nInitialed = False Then Exit Sub
+		m_FilePrintOption.OscilloHeader.Page = chkFooter.CheckState
+	End Sub
+
+	''' <summary>
+	''' Stores the state of the box that changed in the field that Load reads it from.
+	''' </summary>
+	Private Sub chkItemGraph_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkItemGraph.CheckStateChanged
+		If nInitialed = False Then Exit Sub
+		Select Case chkItemGraph.GetIndex(eventSender)
+			Case 0
+				m_FilePrintOption.OscilloOption.MonInfo = chkItemGraph(0).CheckState
+		End Select
+	End Sub
+
+	''' <summary>
+	''' Stores the state of the box that changed in the field that Load reads it from.
+	''' </summary>
+	Private Sub chkItemUser_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkItemUser.CheckStateChanged
+		If nInitialed = False Then Exit Sub
+		Select Case chkItemUser.GetIndex(eventSender)
+			Case 0
+				m_FilePrintOption.OscilloOption.UserPrm = chkItemUser(0).CheckState
+			Case 1
+				m_FilePrintOption.OscilloOption.Name = chkItemUser(1).CheckState
+			Case 2
+				m_FilePrintOption.OscilloOption.Switch_Renamed = chkItemUser(2).CheckState
+			Case 3
+				m_FilePrintOption.OscilloOption.Unit = chkItemUser(3).CheckState
+			Case 4
+				m_FilePrintOption.OscilloOption.Default_Renamed = chkItemUser(4).CheckState
+		End Select
+	End Sub
+
+	Private Sub chkItemEtc_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkItemEtc.CheckStateChanged
+		If nInitialed = False Then Exit Sub
+		m_FilePrintOption.OscilloOption.Comment = chkItemEtc.CheckState
+	End Sub
 End Class

@@ -83,4 +83,26 @@ Partial Friend Class InfReplacerResult
 		SSTab1.Font = VB6.FontChangeSize(SSTab1.Font, CDec(m_strStringRes(141)))
 		txtTitle.Font = VB6.FontChangeSize(txtTitle.Font, CDec(m_strStringRes(141)))
 	End Sub
+	''' <summary>
+	''' Stores the state of the box that changed in the field that Load reads it from.
+	''' </summary>
+	Private Sub chkHeader_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If nInitialed = False Then Exit Sub
+		Select Case chkHeader.GetIndex(eventSender)
+			Case 0
+				m_FilePrintOption.ReplacerResultHeader.Title = chkHeader(0).CheckState
+				txtTitle.Enabled = (chkHeader(0).CheckState <> System.Windows.Forms.CheckState.Unchecked)
+			Case 1
+				m_FilePrintOption.ReplacerResultHeader.Type_Renamed = chkHeader(1).CheckState
+			Case 2
+				m_FilePrintOption.ReplacerResultHeader.PrnDate = chkHeader(2).CheckState
+			Case 3
+				m_FilePrintOption.ReplacerResultHeader.FileName = chkHeader(3).CheckState
+		End Select
+	End Sub
+
+	Private Sub chkFooter_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If nInitialed = False Then Exit Sub
+		m_FilePrintOption.ReplacerResultHeader.Page = chkFooter.CheckState
+	End Sub
 End Class

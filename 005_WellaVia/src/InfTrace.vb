@@ -246,4 +246,72 @@ Friend Class InfTrace
         chkItemOverlap.Font = VB6.FontChangeSize(chkItemUser(i).Font, CDec(m_strStringRes(141)))
         chkItemEtc.Font = VB6.FontChangeSize(chkItemUser(i).Font, CDec(m_strStringRes(141)))
     End Sub
+	''' <summary>
+	''' Stores the state of the box that changed in the field that Load reads it from.
+	''' </summary>
+	Private Sub chkHeader_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If nInitialed = False Then Exit Sub
+		Select Case chkHeader.GetIndex(eventSender)
+			Case 0
+				m_FilePrintOption.TraceHeader.Title = chkHeader(0).CheckState
+				txtTitle.Enabled = (chkHeader(0).CheckState <> System.Windows.Forms.CheckState.Unchecked)
+			Case 1
+				m_FilePrintOption.TraceHeader.Type_Renamed = chkHeader(1).CheckState
+			Case 2
+				m_FilePrintOption.TraceHeader.PrnDate = chkHeader(2).CheckState
+			Case 3
+				m_FilePrintOption.TraceHeader.FileName = chkHeader(3).CheckState
+		End Select
+	End Sub
+
+	Private Sub chkFooter_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If nInitialed = False Then Exit Sub
+		m_FilePrintOption.TraceHeader.Page = chkFooter.CheckState
+	End Sub
+
+	Private Sub chkItemOverlap_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If nInitialed = False Then Exit Sub
+		m_FilePrintOption.TraceOption.OverlapData = chkItemOverlap.CheckState
+	End Sub
+
+	''' <summary>
+	''' Stores the state of the box that changed in the field that Load reads it from.
+	''' </summary>
+	Private Sub chkItemGraph_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If nInitialed = False Then Exit Sub
+		Select Case chkItemGraph.GetIndex(eventSender)
+			Case 0
+				m_FilePrintOption.TraceOption.Trigger = chkItemGraph(0).CheckState
+			Case 1
+				m_FilePrintOption.TraceOption.DataDate = chkItemGraph(1).CheckState
+		End Select
+	End Sub
+
+	''' <summary>
+	''' Stores the state of the box that changed in the field that Load reads it from.
+	''' </summary>
+	Private Sub chkItemUser_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If nInitialed = False Then Exit Sub
+		Select Case chkItemUser.GetIndex(eventSender)
+			Case 0
+				m_FilePrintOption.TraceOption.UserPrm = chkItemUser(0).CheckState
+				' Name, switches, unit and default belong to the parameters and go with them.
+				For i As Short = 1 To 4
+					chkItemUser(i).Enabled = (chkItemUser(0).CheckState <> System.Windows.Forms.CheckState.Unchecked)
+				Next
+			Case 1
+				m_FilePrintOption.TraceOption.Name = chkItemUser(1).CheckState
+			Case 2
+				m_FilePrintOption.TraceOption.Switch_Renamed = chkItemUser(2).CheckState
+			Case 3
+				m_FilePrintOption.TraceOption.Unit = chkItemUser(3).CheckState
+			Case 4
+				m_FilePrintOption.TraceOption.Default_Renamed = chkItemUser(4).CheckState
+		End Select
+	End Sub
+
+	Private Sub chkItemEtc_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If nInitialed = False Then Exit Sub
+		m_FilePrintOption.TraceOption.Comment = chkItemEtc.CheckState
+	End Sub
 End Class

@@ -122,4 +122,48 @@ Friend Class InfUser
 		txtTitle.font = FontChangeSize((txtTitle.Font), CDec(m_strStringRes(141)))   '言語別フォントサイズ取得
 		'***********************
 	End Sub
+	''' <summary>
+	''' Stores the state of the box that changed in the field that Load reads it from.
+	''' </summary>
+	Private Sub chkHeader_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkHeader.CheckStateChanged
+		If nInitialed = False Then Exit Sub
+		Select Case chkHeader.GetIndex(eventSender)
+			Case 0
+				m_FilePrintOption.UserHeader.Title = chkHeader(0).CheckState
+				txtTitle.Enabled = (chkHeader(0).CheckState <> System.Windows.Forms.CheckState.Unchecked)
+			Case 1
+				m_FilePrintOption.UserHeader.Type_Renamed = chkHeader(1).CheckState
+			Case 2
+				m_FilePrintOption.UserHeader.PrnDate = chkHeader(2).CheckState
+			Case 3
+				m_FilePrintOption.UserHeader.FileName = chkHeader(3).CheckState
+		End Select
+	End Sub
+
+	Private Sub chkFooter_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkFooter.CheckStateChanged
+		If nInitialed = False Then Exit Sub
+		m_FilePrintOption.UserHeader.Page = chkFooter.CheckState
+	End Sub
+
+	''' <summary>
+	''' Stores the state of the box that changed in the field that Load reads it from.
+	''' </summary>
+	Private Sub chkItemUser_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkItemUser.CheckStateChanged
+		If nInitialed = False Then Exit Sub
+		Select Case chkItemUser.GetIndex(eventSender)
+			Case 0
+				m_FilePrintOption.UserOption.Name = chkItemUser(0).CheckState
+			Case 1
+				m_FilePrintOption.UserOption.Switch_Renamed = chkItemUser(1).CheckState
+			Case 2
+				m_FilePrintOption.UserOption.Unit = chkItemUser(2).CheckState
+			Case 3
+				m_FilePrintOption.UserOption.Default_Renamed = chkItemUser(3).CheckState
+		End Select
+	End Sub
+
+	Private Sub chkItemEtc_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkItemEtc.CheckStateChanged
+		If nInitialed = False Then Exit Sub
+		m_FilePrintOption.UserOption.Comment = chkItemEtc.CheckState
+	End Sub
 End Class

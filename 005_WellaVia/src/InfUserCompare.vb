@@ -70,4 +70,26 @@ Friend Class InfUserCompare
         txtTitle.Font = VB6.FontChangeSize(txtTitle.Font, CDec(m_strStringRes(141)))
     End Sub
 
+	''' <summary>
+	''' Stores the state of the box that changed in the field that Load reads it from.
+	''' </summary>
+	Private Sub chkHeader_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If nInitialed = False Then Exit Sub
+		Select Case chkHeader.GetIndex(eventSender)
+			Case 0
+				m_FilePrintOption.UserCompareHeader.Title = chkHeader(0).CheckState
+				txtTitle.Enabled = (chkHeader(0).CheckState <> System.Windows.Forms.CheckState.Unchecked)
+			Case 1
+				m_FilePrintOption.UserCompareHeader.Type_Renamed = chkHeader(1).CheckState
+			Case 2
+				m_FilePrintOption.UserCompareHeader.PrnDate = chkHeader(2).CheckState
+			Case 3
+				m_FilePrintOption.UserCompareHeader.FileName = chkHeader(3).CheckState
+		End Select
+	End Sub
+
+	Private Sub chkFooter_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If nInitialed = False Then Exit Sub
+		m_FilePrintOption.UserCompareHeader.Page = chkFooter.CheckState
+	End Sub
 End Class

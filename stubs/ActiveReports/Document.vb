@@ -1,0 +1,150 @@
+' Stand-in for ActiveReports for .NET (namespace DataDynamics.ActiveReports.Document): the laid-out
+' pages of a report run, each kept as what is to be drawn, so that the viewer and the printer draw
+' the same, and the printer that prints them.
+Imports System.Drawing.Drawing2D
+Imports System.Drawing.Printing
+
+Namespace DataDynamics.ActiveReports.Document
+
+    ''' <summary>One drawn thing of a page: text, an image or both, with its box and borders.</summary>
+    Public Class PageItem
+        Public Property Bounds As RectangleF
+        Public Property Text As String
+        Public Property Font As Font
+        Public Property Wrap As Boolean
+        Public Property Alignment As String = ""
+        Public Property BackColor As Color = Color.Transparent
+        Public Property Image As Image
+        Public Property SizeMode As SizeModes
+        Public Property Border As Border
+
+        ''' <summary>Draws the item on a Graphics whose units are inches.</summary>
+        Public Sub Draw(ByVal g As Graphics)
+            If BackColor.A > 0 Then
+                Using b As New SolidBrush(BackColor)
+                    g.FillRectangle(b, Bounds)
+                End Using
+            End If
+            If Image IsNot Nothing Then
+                Dim r As RectangleF = Bounds
+                If SizeMode = SizeModes.Zoom AndAlso Image.Width > 0 AndAlso Image.Height > 0 Then
+                    Dim scale As Single = Math.Min(Bounds.Width / Image.Width, Bounds.Height / Image.Height)
+                    r = New RectangleF(Bounds.X, Bounds.Y, Image.Width * scale, Image.Height * scale)
+                End If
+                g.DrawImage(Image, r)
+            End If
+            If Not String.IsNullOrEmpty(Text) AndAlso Font IsNot Nothing Then
+                Using f As New StringFormat()
+                    Select Case Alignment.ToLowerInvariant()
+                        Case "center" : f.Alignment = StringAlignment.Center
+                        Case "right" : f.Alignment = StringAlignment.Far
+                        Case Else : f.Alignment = StringAlignment.Near
+                    End Select
+                    f.LineAlignment = If(Wrap, StringAlignment.Near, StringAlignment.Center)
+                    If Not Wrap Then f.FormatFlags = StringFormatFlags.NoWrap
+                    f.Trimming = StringTrimming.Character
+                    Dim inner As New RectangleF(Bounds.X + 0.03!, Bounds.Y, Math.Max(0, Bounds.Width - 0.06!), Bounds.Height)
+                    g.DrawString(Text, Font, Brushes.Black, inner, f)
+                End Using
+            End If
+            DrawLine(g, Border.TopStyle, Border.TopColor, Bounds.Left, Bounds.Top, Bounds.Right, Bounds.Top)
+            DrawLine(g, Border.BottomStyle, Border.BottomColor, Bounds.Left, Bounds.Bottom, Bounds.Right, Bounds.Bottom)
+            DrawLine(g, Border.LeftStyle, Border.LeftColor, Bounds.Left, Bounds.Top, Bounds.Left, Bounds.Bottom)
+            DrawLine(g, Border.RightStyle, Border.RightColor, Bounds.Right, Bounds.Top, Bounds.Right, Bounds.Bottom)
+        End Sub
+
+        Private Shared Sub DrawLine(ByVal g As Graphics, ByVal style As BorderLineStyle, ByVal color As Color,
+                                    ByVal x1 As Single, ByVal y1 As Single, ByVal x2 As Single, ByVal y2 As Single)
+            If style = BorderLineStyle.None Then Return
+            Using p As New Pen(color, 0.01!)
+                g.DrawLine(p, x1, y1, x2, y2)
+            End Using
+        End Sub
+    End Class
+
+    ''' <summary>One page: its paper size in inches and what is drawn on it.</summary>
+    Public Class Page
+        Public ReadOnly Property Width As Single
+        Public ReadOnly Property Height As Single
+        Public ReadOnly Property Items As New List(Of PageItem)
+
+        Public Sub New(ByVal width As Single, ByVal height As Single)
+            Me.Width = width
+            Me.Height = height
+        End Sub
+
+        ''' <summary>Draws the page with its top left at the origin of g, in inches.</summary>
+        Public Sub Draw(ByVal g As Graphics)
+            Dim state As GraphicsState = g.Save()
+            g.PageUnit = GraphicsUnit.Inch
+            g.SmoothingMode = SmoothingMode.AntiAlias
+            For Each item As PageItem In Items
+                item.Draw(g)
+            Next
+            g.Restore(state)
+        End Sub
+    End Class
+
+    Public Class PagesCollection
+        Inherits List(Of Page)
+    End Class
+
+    ''' <summary>
+    ''' A PrintDocument whose PrintPage draws the document's pages in turn, within the page
+    ''' range when the settings ask for some pages.
+    ''' </summary>
+    Public Class Printer
+        Inherits PrintDocument
+
+        Private ReadOnly m_Document As Document
+        Private m_Next As Integer
+        Private m_Last As Integer
+
+        Friend Sub New(ByVal document As Document)
+            m_Document = document
+        End Sub
+
+        Protected Overrides Sub OnBeginPrint(ByVal e As PrintEventArgs)
+            MyBase.OnBeginPrint(e)
+            m_Next = 0
+            m_Last = m_Document.Pages.Count - 1
+            If PrinterSettings.PrintRange = PrintRange.SomePages Then
+                m_Next = Math.Max(0, PrinterSettings.FromPage - 1)
+                m_Last = Math.Min(m_Last, PrinterSettings.ToPage - 1)
+            End If
+        End Sub
+
+        Protected Overrides Sub OnPrintPage(ByVal e As PrintPageEventArgs)
+            MyBase.OnPrintPage(e)
+            If m_Next <= m_Last Then
+                m_Document.Pages(m_Next).Draw(e.Graphics)
+            End If
+            m_Next += 1
+            e.HasMorePages = m_Next <= m_Last
+        End Sub
+    End Class
+
+    ''' <summary>The pages of a report run, and the printer that prints them.</summary>
+    Public Class Document
+        Public ReadOnly Property Name As String
+        Public ReadOnly Property Pages As New PagesCollection()
+        Public ReadOnly Property Printer As Printer
+
+        Public Sub New(ByVal name As String)
+            Me.Name = name
+            Printer = New Printer(Me)
+            Printer.DocumentName = name
+        End Sub
+
+        ''' <summary>Prints the pages on Printer's settings, after the print dialog if asked.</summary>
+        Public Sub Print(ByVal showPrintDialog As Boolean, ByVal showPrintProgressDialog As Boolean, ByVal usePrintingThread As Boolean)
+            If showPrintDialog Then
+                Using dialog As New PrintDialog()
+                    dialog.Document = Printer
+                    If dialog.ShowDialog() <> DialogResult.OK Then Return
+                End Using
+            End If
+            Printer.Print()
+        End Sub
+    End Class
+End Namespace

@@ -190,13 +190,17 @@ Public Class rptWellaVia
 	Friend Sub ReadData()
 		Select Case m_strExecModule
 			Case "User"
-				If ReadFile(m_strPathTMP & conFileUser) < 0 OrElse SetDataTbl_User() = 0 Then Call DspError(2)
+				m_nTotal = ReadFile(m_strPathTMP & conFileUser)
+				If m_nTotal < 0 OrElse SetDataTbl_User() = 0 Then Call DspError(2)
 			Case "Trace"
-				If ReadFile(m_strPathTMP & conFileTrace) < 0 OrElse SetDataTbl_Trace() = 0 Then Call DspError(3)
+				m_nTotal = ReadFile(m_strPathTMP & conFileTrace)
+				If m_nTotal < 0 OrElse SetDataTbl_Trace() = 0 Then Call DspError(3)
 			Case "UserCompare"
-				If ReadFile(m_strPathTMP & conFileUserCompare) < 0 OrElse SetDataTbl_UserCompare() = 0 Then Call DspError(4)
+				m_nTotal = ReadFile(m_strPathTMP & conFileUserCompare)
+				If m_nTotal < 0 OrElse SetDataTbl_UserCompare() = 0 Then Call DspError(4)
 			Case "ReplacerResult"
-				If ReadFile(m_strPathTMP & conFileReplacerResult) < 0 OrElse SetDataTbl_ReplacerResult() = 0 Then Call DspError(5)
+				m_nTotal = ReadFile(m_strPathTMP & conFileReplacerResult)
+				If m_nTotal < 0 OrElse SetDataTbl_ReplacerResult() = 0 Then Call DspError(5)
 		End Select
 	End Sub
 

@@ -18,8 +18,12 @@ Namespace DataDynamics.ActiveReports.Document
         Public Property SizeMode As SizeModes
         Public Property Border As Border
 
-        ''' <summary>Draws the item on a Graphics whose units are inches.</summary>
-        Public Sub Draw(ByVal g As Graphics)
+        ''' <summary>
+        ''' Draws the item on g, whose units are upi to the inch, with the page's top left at
+        ''' (ox, oy) in those units.
+        ''' </summary>
+        Public Sub Draw(ByVal g As Graphics, ByVal upi As Single, ByVal ox As Single, ByVal oy As Single)
+            Dim Bounds As New RectangleF(ox + Me.Bounds.X * upi, oy + Me.Bounds.Y * upi, Me.Bounds.Width * upi, Me.Bounds.Height * upi)
             If BackColor.A > 0 Then
                 Using b As New SolidBrush(BackColor)
                     g.FillRectangle(b, Bounds)
@@ -40,23 +44,24 @@ Namespace DataDynamics.ActiveReports.Document
                         Case "right" : f.Alignment = StringAlignment.Far
                         Case Else : f.Alignment = StringAlignment.Near
                     End Select
-                    f.LineAlignment = If(Wrap, StringAlignment.Near, StringAlignment.Center)
+                    f.LineAlignment = StringAlignment.Center
                     If Not Wrap Then f.FormatFlags = StringFormatFlags.NoWrap
                     f.Trimming = StringTrimming.Character
-                    Dim inner As New RectangleF(Bounds.X + 0.03!, Bounds.Y, Math.Max(0, Bounds.Width - 0.06!), Bounds.Height)
+                    Dim inner As New RectangleF(Bounds.X + 0.03! * upi, Bounds.Y, Math.Max(0, Bounds.Width - 0.06! * upi), Bounds.Height)
                     g.DrawString(Text, Font, Brushes.Black, inner, f)
                 End Using
             End If
-            DrawLine(g, Border.TopStyle, Border.TopColor, Bounds.Left, Bounds.Top, Bounds.Right, Bounds.Top)
-            DrawLine(g, Border.BottomStyle, Border.BottomColor, Bounds.Left, Bounds.Bottom, Bounds.Right, Bounds.Bottom)
-            DrawLine(g, Border.LeftStyle, Border.LeftColor, Bounds.Left, Bounds.Top, Bounds.Left, Bounds.Bottom)
-            DrawLine(g, Border.RightStyle, Border.RightColor, Bounds.Right, Bounds.Top, Bounds.Right, Bounds.Bottom)
+            Dim w As Single = 0.01! * upi
+            DrawLine(g, w, Border.TopStyle, Border.TopColor, Bounds.Left, Bounds.Top, Bounds.Right, Bounds.Top)
+            DrawLine(g, w, Border.BottomStyle, Border.BottomColor, Bounds.Left, Bounds.Bottom, Bounds.Right, Bounds.Bottom)
+            DrawLine(g, w, Border.LeftStyle, Border.LeftColor, Bounds.Left, Bounds.Top, Bounds.Left, Bounds.Bottom)
+            DrawLine(g, w, Border.RightStyle, Border.RightColor, Bounds.Right, Bounds.Top, Bounds.Right, Bounds.Bottom)
         End Sub
 
-        Private Shared Sub DrawLine(ByVal g As Graphics, ByVal style As BorderLineStyle, ByVal color As Color,
+        Private Shared Sub DrawLine(ByVal g As Graphics, ByVal width As Single, ByVal style As BorderLineStyle, ByVal color As Color,
                                     ByVal x1 As Single, ByVal y1 As Single, ByVal x2 As Single, ByVal y2 As Single)
             If style = BorderLineStyle.None Then Return
-            Using p As New Pen(color, 0.01!)
+            Using p As New Pen(color, width)
                 g.DrawLine(p, x1, y1, x2, y2)
             End Using
         End Sub
@@ -73,15 +78,20 @@ Namespace DataDynamics.ActiveReports.Document
             Me.Height = height
         End Sub
 
-        ''' <summary>Draws the page with its top left at the origin of g, in inches.</summary>
-        Public Sub Draw(ByVal g As Graphics)
-            Dim state As GraphicsState = g.Save()
-            g.PageUnit = GraphicsUnit.Inch
-            g.SmoothingMode = SmoothingMode.AntiAlias
+        ''' <summary>Draws the page with its top left at (ox, oy) inches on g.</summary>
+        Public Sub Draw(ByVal g As Graphics, Optional ByVal ox As Single = 0, Optional ByVal oy As Single = 0)
+            Dim upi As Single
+            Select Case g.PageUnit
+                Case GraphicsUnit.Display : upi = 100
+                Case GraphicsUnit.Inch : upi = 1
+                Case GraphicsUnit.Point : upi = 72
+                Case GraphicsUnit.Document : upi = 300
+                Case GraphicsUnit.Millimeter : upi = 25.4!
+                Case Else : upi = g.DpiX
+            End Select
             For Each item As PageItem In Items
-                item.Draw(g)
+                item.Draw(g, upi, ox * upi, oy * upi)
             Next
-            g.Restore(state)
         End Sub
     End Class
 

@@ -267,13 +267,10 @@ Namespace DataDynamics.ActiveReports.Viewer
             Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
                 MyBase.OnPaint(e)
                 Dim y As Single = Gap
+                Dim dpi As Single = e.Graphics.DpiX
                 For Each p As Document.Page In Pages
-                    Dim state As Drawing2D.GraphicsState = e.Graphics.Save()
-                    e.Graphics.PageUnit = GraphicsUnit.Inch
-                    e.Graphics.FillRectangle(Brushes.White, Gap, y, p.Width, p.Height)
-                    e.Graphics.TranslateTransform(Gap, y)
-                    p.Draw(e.Graphics)
-                    e.Graphics.Restore(state)
+                    e.Graphics.FillRectangle(Brushes.White, Gap * dpi, y * dpi, p.Width * dpi, p.Height * dpi)
+                    p.Draw(e.Graphics, Gap, y)
                     y += p.Height + Gap
                 Next
             End Sub

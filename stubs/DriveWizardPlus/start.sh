@@ -7,6 +7,7 @@
 #   start.sh <module> [data file] [language id]
 #
 # module: User, Trace, UserCompare, ReplacerResult or PrnSetting; language id: 9 unless given.
+# The data file is copied to the temp folder as <module>.tmp, with the graphs (*.png) beside it.
 # PROGRAM (the folder of WellaVia.exe) and AppData may be set beforehand.
 set -e
 module="$1"
@@ -45,6 +46,8 @@ tmp="$AppData/Ixbeza/DriveWizardPlus/$hex"
 mkdir -p "$tmp"
 if [ -n "$data" ]; then
   cp "$data" "$tmp/$module.tmp"
+  # the graphs that a trace names, which the host leaves beside it
+  for f in "$(dirname "$data")"/*.png; do [ -f "$f" ] && cp "$f" "$tmp/"; done
 fi
 
 cd "$PROGRAM"

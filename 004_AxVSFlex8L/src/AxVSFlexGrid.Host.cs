@@ -3,6 +3,7 @@ namespace AxVSFlex8L
     using System;
     using System.Reflection;
     using System.Reflection.Emit;
+    using System.Runtime.Remoting;
     using System.Runtime.Remoting.Messaging;
     using System.Runtime.Remoting.Proxies;
     using System.Windows.Forms;
@@ -17,7 +18,11 @@ namespace AxVSFlex8L
     {
         private ContainerControl containingControl;
 
-        private static readonly Action<Control> controlCreateHandle = MakeControlCreateHandle();
+        private static readonly Action<Control> controlCreateHandle =
+            (Action<Control>)NonVirtual("CreateHandle", typeof(Action<Control>));
+
+        private static readonly WndProcCall controlWndProc =
+            (WndProcCall)NonVirtual("WndProc", typeof(WndProcCall));
 
         public new ContainerControl ContainingControl
         {
@@ -62,16 +67,37 @@ namespace AxVSFlex8L
             catch (NotSupportedException) { controlCreateHandle(this); }
         }
 
-        /// <summary>Control.CreateHandle, called without AxHost's override.</summary>
-        private static Action<Control> MakeControlCreateHandle()
+        /// <summary>
+        /// With the stand-in, a window moved, resized or destroyed is handled as Control handles it
+        /// (AxHost leaves it to the OCX), so that the bounds, and the stand-in docked in them,
+        /// follow it, and a closed form that is shown again makes a new window.
+        /// </summary>
+        protected override void WndProc(ref Message m)
         {
-            MethodInfo method = typeof(Control).GetMethod("CreateHandle", BindingFlags.NonPublic | BindingFlags.Instance);
-            DynamicMethod call = new DynamicMethod("ControlCreateHandle", null, new[] { typeof(Control) }, typeof(AxVSFlexGrid), true);
+            const int WM_DESTROY = 0x0002;
+            const int WM_WINDOWPOSCHANGED = 0x0047;
+            if ((m.Msg == WM_WINDOWPOSCHANGED || m.Msg == WM_DESTROY) && this.ocx != null && RemotingServices.IsTransparentProxy(this.ocx))
+                controlWndProc(this, ref m);
+            else
+                base.WndProc(ref m);
+        }
+
+        private delegate void WndProcCall(Control control, ref Message m);
+
+        /// <summary>A delegate that calls Control's own method of that name, without AxHost's override.</summary>
+        private static Delegate NonVirtual(string name, Type delegateType)
+        {
+            MethodInfo method = typeof(Control).GetMethod(name, BindingFlags.NonPublic | BindingFlags.Instance);
+            ParameterInfo[] parameters = method.GetParameters();
+            Type[] types = new Type[parameters.Length + 1];
+            types[0] = typeof(Control);
+            for (int i = 0; i < parameters.Length; i++) types[i + 1] = parameters[i].ParameterType;
+            DynamicMethod call = new DynamicMethod("Control" + name, null, types, typeof(AxVSFlexGrid), true);
             ILGenerator il = call.GetILGenerator();
-            il.Emit(OpCodes.Ldarg_0);
+            for (int i = 0; i < types.Length; i++) il.Emit(OpCodes.Ldarg, i);
             il.Emit(OpCodes.Call, method);
             il.Emit(OpCodes.Ret);
-            return (Action<Control>)call.CreateDelegate(typeof(Action<Control>));
+            return call.CreateDelegate(delegateType);
         }
 
         /// <summary>Forwards each call of IVSFlexGrid to the member of that name of another object.</summary>

@@ -71,7 +71,7 @@ Friend Module FileModule
                 Case "User1Name"
                     m_FilePrintOption.User(0).UserName = strLine
                 Case "User1Adr"
-                    m_FilePrintOption.User(0).UserAdr = strLine
+                    m_FilePrintOption.User(0).UserAdr = RestoreCRLF(strLine)
                 Case "User2Title"
                     m_FilePrintOption.User(1).UserTitle = strLine
                 Case "User2Corp"
@@ -140,11 +140,12 @@ Friend Module FileModule
                     m_FilePrintOption.TraceOption.Default_Renamed = CShort(GetNextParam(strLine))
                     m_FilePrintOption.TraceOption.Comment = CShort(GetNextParam(strLine))
 
-                    ' OverlapData is a ninth field, read only when FileSpec is above 2 and the
-                    ' field is not empty. File-Spec must come before TraceOption in the file, or
-                    ' the FileSpec left over from an earlier call decides. When the field is
-                    ' skipped, OverlapData keeps its previous value.
-                    If (m_FilePrintOption.FileSpec > 2) Then
+                    ' OverlapData is a ninth field, which SavePrintOption writes with File-Spec 2;
+                    ' it is read when FileSpec is 2 or above and the field is not empty. File-Spec
+                    ' must come before TraceOption in the file, or the FileSpec left over from an
+                    ' earlier call decides. When the field is skipped, OverlapData keeps its
+                    ' previous value.
+                    If (m_FilePrintOption.FileSpec >= 2) Then
                         ParamTmp = GetNextParam(strLine)
                         If ParamTmp <> "" Then
                             m_FilePrintOption.TraceOption.OverlapData = CShort(ParamTmp)

@@ -217,7 +217,7 @@ Friend Class PrintSetting
 		
 	End Sub
 	
-	Private Sub DspCover(ByRef blFlg As Boolean)
+	Private Sub DspCover(ByVal blFlg As Boolean)
 				
 		cmdEdit.Enabled = blFlg
 		lblCover1.Enabled = blFlg

@@ -135,8 +135,8 @@ Public Class rptWellaVia
 	''' <summary>One detail row: its cells and their widths in inches, or an image.</summary>
 	Private Class RptRow
 		Public Kind As RowKind
-		Public Cells() As String
-		Public Widths() As Single
+		Public Cells() As String = New String() {}
+		Public Widths() As Single = New Single() {}
 		Public Image As System.Drawing.Image
 		Public NewPage As Boolean
 	End Class

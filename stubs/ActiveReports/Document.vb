@@ -38,18 +38,27 @@ Namespace DataDynamics.ActiveReports.Document
                 g.DrawImage(Image, r)
             End If
             If Not String.IsNullOrEmpty(Text) AndAlso Font IsNot Nothing Then
-                Using f As New StringFormat()
+                ' Each line is placed here and drawn at a point: Mono's printing draws no text laid
+                ' out in a rectangle.
+                Dim lines As String() = Text.Replace(vbCrLf, vbLf).Split(ControlChars.Lf)
+                If Not Wrap Then lines = New String() {String.Join(" ", lines)}
+                Dim inner As New RectangleF(Bounds.X + 0.03! * upi, Bounds.Y, Math.Max(0, Bounds.Width - 0.06! * upi), Bounds.Height)
+                Dim lineHeight As Single = g.MeasureString("Ag", Font).Height
+                Dim y As Single = inner.Y + (inner.Height - lineHeight * lines.Length) / 2
+                For Each line As String In lines
+                    Dim width As Single = g.MeasureString(line, Font).Width
+                    While line.Length > 0 AndAlso width > inner.Width
+                        line = line.Substring(0, line.Length - 1)
+                        width = g.MeasureString(line, Font).Width
+                    End While
+                    Dim x As Single = inner.X
                     Select Case Alignment.ToLowerInvariant()
-                        Case "center" : f.Alignment = StringAlignment.Center
-                        Case "right" : f.Alignment = StringAlignment.Far
-                        Case Else : f.Alignment = StringAlignment.Near
+                        Case "center" : x = inner.X + (inner.Width - width) / 2
+                        Case "right" : x = inner.Right - width
                     End Select
-                    f.LineAlignment = StringAlignment.Center
-                    If Not Wrap Then f.FormatFlags = StringFormatFlags.NoWrap
-                    f.Trimming = StringTrimming.Character
-                    Dim inner As New RectangleF(Bounds.X + 0.03! * upi, Bounds.Y, Math.Max(0, Bounds.Width - 0.06! * upi), Bounds.Height)
-                    g.DrawString(Text, Font, Brushes.Black, inner, f)
-                End Using
+                    g.DrawString(line, Font, Brushes.Black, x, y)
+                    y += lineHeight
+                Next
             End If
             Dim w As Single = 0.01! * upi
             DrawLine(g, w, Border.TopStyle, Border.TopColor, Bounds.Left, Bounds.Top, Bounds.Right, Bounds.Top)
@@ -127,6 +136,8 @@ Namespace DataDynamics.ActiveReports.Document
         Protected Overrides Sub OnPrintPage(ByVal e As PrintPageEventArgs)
             MyBase.OnPrintPage(e)
             If m_Next <= m_Last Then
+                ' In points, Mono's printing places text where it places lines.
+                e.Graphics.PageUnit = GraphicsUnit.Point
                 m_Document.Pages(m_Next).Draw(e.Graphics)
             End If
             m_Next += 1

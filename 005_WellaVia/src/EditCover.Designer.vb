@@ -59,7 +59,7 @@ Partial Class EditCover
 			Me.tabCover.TabPages.Add(pages(i))
 		Next
 		Me.tabCover.Location = New System.Drawing.Point(8, 8)
-		Me.tabCover.Size = New System.Drawing.Size(472, 300)
+		Me.tabCover.Size = New System.Drawing.Size(472, 430)
 		Me.tabCover.TabIndex = 0
 
 		Dim sender(7) As System.Windows.Forms.TextBox, senderLbl(7) As System.Windows.Forms.Label
@@ -92,7 +92,7 @@ Partial Class EditCover
 		Me.lblPicture.Size = New System.Drawing.Size(128, 20)
 		Me.picLogo = New System.Windows.Forms.PictureBox
 		Me.picLogo.Location = New System.Drawing.Point(140, top)
-		Me.picLogo.Size = New System.Drawing.Size(120, 40)
+		Me.picLogo.Size = New System.Drawing.Size(160, 60)
 		Me.picLogo.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
 		Me.picLogo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
 		pages(0).Controls.Add(Me.lblPicture)
@@ -123,22 +123,22 @@ Partial Class EditCover
 		Me.lblGreeting2.Size = New System.Drawing.Size(440, 18)
 		Me.txtGreeting = NewBox(10)
 		Me.txtGreeting.Location = New System.Drawing.Point(8, 50)
-		Me.txtGreeting.Size = New System.Drawing.Size(448, 210)
+		Me.txtGreeting.Size = New System.Drawing.Size(448, 330)
 		Me.txtGreeting.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
 		pages(4).Controls.Add(Me.lblGreeting1)
 		pages(4).Controls.Add(Me.lblGreeting2)
 		pages(4).Controls.Add(Me.txtGreeting)
 
 		Me.cmdOK = New System.Windows.Forms.Button
-		Me.cmdOK.Location = New System.Drawing.Point(304, 316)
+		Me.cmdOK.Location = New System.Drawing.Point(304, 446)
 		Me.cmdOK.Size = New System.Drawing.Size(84, 26)
 		Me.cmdCancel = New System.Windows.Forms.Button
-		Me.cmdCancel.Location = New System.Drawing.Point(396, 316)
+		Me.cmdCancel.Location = New System.Drawing.Point(396, 446)
 		Me.cmdCancel.Size = New System.Drawing.Size(84, 26)
 
 		Me.AcceptButton = Nothing
 		Me.CancelButton = Me.cmdCancel
-		Me.ClientSize = New System.Drawing.Size(488, 350)
+		Me.ClientSize = New System.Drawing.Size(488, 480)
 		Me.Controls.Add(Me.tabCover)
 		Me.Controls.Add(Me.cmdOK)
 		Me.Controls.Add(Me.cmdCancel)

@@ -48,6 +48,7 @@ Public Class PrintSettingTests
         Assert.Equal("Name", GridCell(f.Grid, 4, 0))
 
         f.chkCover.CheckState = CheckState.Checked
+        Assert.Equal(CheckState.Checked, f.chkCover.CheckState)
         Assert.Equal(1S, m_FilePrintOption.Cover)
         Assert.Equal(1S, m_FilePrintOption.SelectCover)
         Assert.Equal("Ben", GridCell(f.Grid, 4, 1))

@@ -14,6 +14,7 @@ Friend Module TestEnv
         m_nLangID = 9
         m_strExecModule = strModule
         m_strPathHELP = Nothing
+        m_FileUserPrm = New USER_PRM_G()
         Dim dir As String = Path.Combine(Path.GetTempPath(), "wellavia-tests", Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         m_strPathTMP = dir & Path.DirectorySeparatorChar

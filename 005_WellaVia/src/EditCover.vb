@@ -18,6 +18,8 @@ Friend Class EditCover
 			m_vb6FormDefInstance = Me
 		End If
 		InitializeComponent()
+		Call SetFont()
+		Call SetControlString()
 	End Sub
 
 	Public Shared Property DefInstance() As EditCover
@@ -56,8 +58,6 @@ Friend Class EditCover
 	''' </summary>
 	Private Sub EditCover_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
 		If Not Me.Visible Then Exit Sub
-		Call SetFont()
-		Call SetControlString()
 		With m_FilePrintOption
 			txtDrowCorp.Text = CutString(.DrowCorp, conCorpLen)
 			txtDrowSect.Text = CutString(.DrowSect, conSectLen * conSectLines)
@@ -148,9 +148,10 @@ Friend Class EditCover
 	End Function
 
 	Private Function ChkLines(ByVal nTab As Short, ByVal nLineCnt As Short, ByVal nChrCnt As Short, ByVal objText As System.Windows.Forms.TextBox) As Boolean
-		If GetLineCnt(objText.Text, nChrCnt) <= nLineCnt Then Return True
+		If ChkLineCnt(nLineCnt, nChrCnt, objText) <> 0 Then Return True
 		tabCover.SelectedIndex = nTab
-		Return ChkLineCnt(nLineCnt, nChrCnt, objText) <> 0
+		objText.Focus()
+		Return False
 	End Function
 
 	Private Sub cmdLogo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdLogo.Click
@@ -196,17 +197,9 @@ Friend Class EditCover
 		cmdCancel.Text = m_strStringRes(31)
 	End Sub
 
-	''' <summary>Every control takes the language's font name (140) and size (141).</summary>
+	''' <summary>The language's font name (140) and size (141), which every control takes from the form.</summary>
 	Private Sub SetFont()
 		Me.Font = VB6.FontChangeSize(VB6.FontChangeName(Me.Font, m_strStringRes(140)), CDec(m_strStringRes(141)))
-		SetFontOf(Me)
-	End Sub
-
-	Private Sub SetFontOf(ByVal parent As System.Windows.Forms.Control)
-		For Each c As System.Windows.Forms.Control In parent.Controls
-			c.Font = VB6.FontChangeSize(VB6.FontChangeName(c.Font, m_strStringRes(140)), CDec(m_strStringRes(141)))
-			SetFontOf(c)
-		Next
 	End Sub
 	''' <summary>The picture of a logo file that exists, read without holding the file; else Nothing.</summary>
 	Friend Shared Function LoadLogo(ByVal strFileName As String) As System.Drawing.Image

@@ -44,6 +44,10 @@ Namespace DataDynamics.ActiveReports
         Public Property RightStyle As BorderLineStyle
         Public Property TopColor As Color = Color.Black
         Public Property TopStyle As BorderLineStyle
+
+        Friend Function Copy() As Border
+            Return DirectCast(MemberwiseClone(), Border)
+        End Function
     End Class
 
     ''' <summary>A control of a section, placed in inches from the section's top left.</summary>
@@ -64,11 +68,7 @@ Namespace DataDynamics.ActiveReports
         Protected Function NewItem(ByVal x As Single, ByVal y As Single) As PageItem
             Dim item As New PageItem()
             item.Bounds = New RectangleF(x + Left, y + Top, Width, Height)
-            item.Border = New Border() With {
-                .BottomColor = Border.BottomColor, .BottomStyle = Border.BottomStyle,
-                .LeftColor = Border.LeftColor, .LeftStyle = Border.LeftStyle,
-                .RightColor = Border.RightColor, .RightStyle = Border.RightStyle,
-                .TopColor = Border.TopColor, .TopStyle = Border.TopStyle}
+            item.Border = Border.Copy()
             Return item
         End Function
 
@@ -304,10 +304,11 @@ Namespace DataDynamics.ActiveReports
                 m_Page = doc.Pages(n)
                 For Each s As Section In Sections
                     If TypeOf s Is PageHeader Then
+                        s.RaiseFormat()
                         PlaceAt(s, PageSettings.Margins.Top)
                     ElseIf TypeOf s Is PageFooter Then
                         s.RaiseFormat()
-                        PlaceAt(s, PageSettings.PaperHeight - PageSettings.Margins.Bottom - s.Height, False)
+                        PlaceAt(s, PageSettings.PaperHeight - PageSettings.Margins.Bottom - s.Height)
                     End If
                 Next
             Next
@@ -338,13 +339,13 @@ Namespace DataDynamics.ActiveReports
                 (m_Y + s.Height > bottom AndAlso m_Y > top) Then
                 StartPage()
             End If
-            PlaceAt(s, m_Y, False)
+            PlaceAt(s, m_Y)
             m_Y += s.Height
             If s.NewPage = NewPage.After Then m_BreakPending = True
         End Sub
 
-        Private Sub PlaceAt(ByVal s As Section, ByVal y As Single, Optional ByVal format As Boolean = True)
-            If format Then s.RaiseFormat()
+        ''' <summary>Puts what the section's controls show now on the page, at y.</summary>
+        Private Sub PlaceAt(ByVal s As Section, ByVal y As Single)
             If Not s.Visible Then Return
             For Each c As ARControl In s.Controls
                 If c.Visible Then m_Page.Items.Add(c.Snapshot(PageSettings.Margins.Left, y))

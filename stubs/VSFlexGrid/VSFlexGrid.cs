@@ -70,7 +70,6 @@ namespace VSFlexGridStandIn
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
-            e.Graphics.Clear(BackColor);
             int cols = 2;
             foreach (List<string> r in cells) cols = Math.Max(cols, r.Count);
             int rowHeight = Font.Height + 4;

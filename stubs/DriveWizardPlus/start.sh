@@ -4,15 +4,18 @@
 # Mono in files), the language file for the language id, the module's data file in the temp
 # folder, and then the start itself:
 #
-#   start.sh <module> [data file] [language id]
+#   start.sh <module> [data file] [language id] [help file] [help id]
 #
-# module: User, Trace, UserCompare, ReplacerResult or PrnSetting; language id: 9 unless given.
+# module: User, Trace, UserCompare, ReplacerResult or PrnSetting; language id: 9 unless given;
+# help file (a name in the help folder, $PROGRAM/help/) and help id: none 0 unless given.
 # The data file is copied to the temp folder as <module>.tmp, with the graphs (*.png) beside it.
 # PROGRAM (the folder of WellaVia.exe) and AppData may be set beforehand.
 set -e
 module="$1"
 data="$2"
 lang="${3:-9}"
+helpfile="${4:-none}"
+helpid="${5:-0}"
 here="$(cd "$(dirname "$0")/../.." && pwd)"
 PROGRAM="${PROGRAM:-$here/005_WellaVia/src/bin/Debug/net48}"
 export AppData="${AppData:-$HOME/AppData}"
@@ -27,7 +30,7 @@ write_key() {
 <values>
 <value name="SystemPath" type="string">$PROGRAM</value>
 <value name="DriveWizard" type="string">1000</value>
-<value name="DriveWizardHelpPath" type="string">$PROGRAM/help</value>
+<value name="DriveWizardHelpPath" type="string">$PROGRAM/help/</value>
 <value name="LanguageID" type="int">$lang</value>
 </values>
 XML
@@ -51,4 +54,4 @@ if [ -n "$data" ]; then
 fi
 
 cd "$PROGRAM"
-exec mono WellaVia.exe "$module" none 0 1
+exec mono WellaVia.exe "$module" "$helpfile" "$helpid" 1

@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 ''' <summary>
 ''' Edits the cover sheet: the sender (the Drow* fields and the logo), three recipients (User(0) to
@@ -147,7 +147,12 @@ Friend Class EditCover
 		Return False
 	End Function
 
+	''' <summary>
+	''' The box's lines are first joined with CR LF, the line break of the line functions and the
+	''' file: a multi-line box's Enter may put LF alone into Text.
+	''' </summary>
 	Private Function ChkLines(ByVal nTab As Short, ByVal nLineCnt As Short, ByVal nChrCnt As Short, ByVal objText As System.Windows.Forms.TextBox) As Boolean
+		objText.Text = String.Join(vbCrLf, objText.Lines)
 		If ChkLineCnt(nLineCnt, nChrCnt, objText) <> 0 Then Return True
 		tabCover.SelectedIndex = nTab
 		objText.Focus()

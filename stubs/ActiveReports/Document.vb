@@ -39,26 +39,30 @@ Namespace DataDynamics.ActiveReports.Document
             End If
             If Not String.IsNullOrEmpty(Text) AndAlso Font IsNot Nothing Then
                 ' Each line is placed here and drawn at a point: Mono's printing draws no text laid
-                ' out in a rectangle.
-                Dim lines As String() = Text.Replace(vbCrLf, vbLf).Split(ControlChars.Lf)
-                If Not Wrap Then lines = New String() {String.Join(" ", lines)}
-                Dim inner As New RectangleF(Bounds.X + 0.03! * upi, Bounds.Y, Math.Max(0, Bounds.Width - 0.06! * upi), Bounds.Height)
-                Dim lineHeight As Single = g.MeasureString("Ag", Font).Height
-                Dim y As Single = inner.Y + (inner.Height - lineHeight * lines.Length) / 2
-                For Each line As String In lines
-                    Dim width As Single = g.MeasureString(line, Font).Width
-                    While line.Length > 0 AndAlso width > inner.Width
-                        line = line.Substring(0, line.Length - 1)
-                        width = g.MeasureString(line, Font).Width
-                    End While
-                    Dim x As Single = inner.X
-                    Select Case Alignment.ToLowerInvariant()
-                        Case "center" : x = inner.X + (inner.Width - width) / 2
-                        Case "right" : x = inner.Right - width
-                    End Select
-                    g.DrawString(line, Font, Brushes.Black, x, y)
-                    y += lineHeight
-                Next
+                ' out in a rectangle. Mono also draws a font as if g's unit were a pixel, so the font
+                ' is scaled until a line takes the height that the font's metrics give on g.
+                Dim lineHeight As Single = Font.GetHeight(g)
+                Using drawFont As New Font(Font.FontFamily, Font.Size * lineHeight / g.MeasureString("Ag", Font).Height, Font.Style)
+                    Dim lines As String() = Text.Replace(vbCrLf, vbLf).Split(ControlChars.Lf)
+                    If Not Wrap Then lines = New String() {String.Join(" ", lines)}
+                    Dim inner As New RectangleF(Bounds.X + Padding * upi, Bounds.Y, Math.Max(0, Bounds.Width - 2 * Padding * upi), Bounds.Height)
+                    Dim y As Single = inner.Y + (inner.Height - lineHeight * lines.Length) / 2
+                    For Each line As String In lines
+                        ' Wrapped text was broken into lines that fit; a single line is cut to fit.
+                        Dim width As Single = g.MeasureString(line, drawFont).Width
+                        While Not Wrap AndAlso line.Length > 0 AndAlso width > inner.Width
+                            line = line.Substring(0, line.Length - 1)
+                            width = g.MeasureString(line, drawFont).Width
+                        End While
+                        Dim x As Single = inner.X
+                        Select Case Alignment.ToLowerInvariant()
+                            Case "center" : x = inner.X + (inner.Width - width) / 2
+                            Case "right" : x = inner.Right - width
+                        End Select
+                        g.DrawString(line, drawFont, Brushes.Black, x, y)
+                        y += lineHeight
+                    Next
+                End Using
             End If
             Dim w As Single = 0.01! * upi
             DrawLine(g, w, Border.TopStyle, Border.TopColor, Bounds.Left, Bounds.Top, Bounds.Right, Bounds.Top)
@@ -66,6 +70,45 @@ Namespace DataDynamics.ActiveReports.Document
             DrawLine(g, w, Border.LeftStyle, Border.LeftColor, Bounds.Left, Bounds.Top, Bounds.Left, Bounds.Bottom)
             DrawLine(g, w, Border.RightStyle, Border.RightColor, Bounds.Right, Bounds.Top, Bounds.Right, Bounds.Bottom)
         End Sub
+
+        ''' <summary>The room left of and right of the text in its box, in inches.</summary>
+        Friend Const Padding As Single = 0.03!
+
+        Private Shared ReadOnly s_Measure As Graphics = Graphics.FromImage(New Bitmap(1, 1))
+
+        ''' <summary>
+        ''' The text in the lines that it takes in a width of so many inches: broken at its own line
+        ''' breaks, then between words, and within a word that is wider than the width.
+        ''' </summary>
+        Friend Shared Function WrapText(ByVal text As String, ByVal font As Font, ByVal width As Single) As String
+            Dim result As New List(Of String)
+            For Each paragraph As String In text.Replace(vbCrLf, vbLf).Split(ControlChars.Lf)
+                Dim line As String = ""
+                For Each word As String In paragraph.Split(" "c)
+                    Dim candidate As String = If(line = "", word, line & " " & word)
+                    If line <> "" AndAlso TextWidth(candidate, font) > width Then
+                        result.Add(line)
+                        candidate = word
+                    End If
+                    While candidate.Length > 1 AndAlso TextWidth(candidate, font) > width
+                        Dim n As Integer = candidate.Length - 1
+                        While n > 1 AndAlso TextWidth(candidate.Substring(0, n), font) > width
+                            n -= 1
+                        End While
+                        result.Add(candidate.Substring(0, n))
+                        candidate = candidate.Substring(n)
+                    End While
+                    line = candidate
+                Next
+                result.Add(line)
+            Next
+            Return String.Join(vbCrLf, result)
+        End Function
+
+        ''' <summary>The width of a line of text in inches.</summary>
+        Private Shared Function TextWidth(ByVal text As String, ByVal font As Font) As Single
+            Return s_Measure.MeasureString(text, font).Width / s_Measure.DpiX
+        End Function
 
         Private Shared Sub DrawLine(ByVal g As Graphics, ByVal width As Single, ByVal style As BorderLineStyle, ByVal color As Color,
                                     ByVal x1 As Single, ByVal y1 As Single, ByVal x2 As Single, ByVal y2 As Single)

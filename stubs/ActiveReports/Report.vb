@@ -90,6 +90,7 @@ Namespace DataDynamics.ActiveReports
         Protected Function TextItem(ByVal x As Single, ByVal y As Single, ByVal wrap As Boolean) As PageItem
             Dim item As PageItem = NewItem(x, y)
             item.Text = If(Text, "")
+            If wrap AndAlso Font IsNot Nothing Then item.Text = PageItem.WrapText(item.Text, Font, Math.Max(0, Width - 2 * PageItem.Padding))
             item.Font = Font
             item.Wrap = wrap
             item.Alignment = StyleValue(Style, "text-align")
@@ -126,6 +127,13 @@ Namespace DataDynamics.ActiveReports
 
         Friend Overrides Function Snapshot(ByVal x As Single, ByVal y As Single) As PageItem
             Return TextItem(x, y, MultiLine)
+        End Function
+
+        ''' <summary>The height that the box grows to, to hold the lines that its text wraps to.</summary>
+        Friend Function GrownHeight() As Single
+            If Not MultiLine OrElse Font Is Nothing OrElse String.IsNullOrEmpty(Text) Then Return Height
+            Dim nLines As Integer = PageItem.WrapText(Text, Font, Math.Max(0, Width - 2 * PageItem.Padding)).Split(ControlChars.Lf).Length
+            Return Math.Max(Height, nLines * Font.GetHeight(72.0!) / 72 + 2 * PageItem.Padding)
         End Function
     End Class
 
@@ -305,10 +313,10 @@ Namespace DataDynamics.ActiveReports
                 For Each s As Section In Sections
                     If TypeOf s Is PageHeader Then
                         s.RaiseFormat()
-                        PlaceAt(s, PageSettings.Margins.Top)
+                        PlaceAt(s, PageSettings.Margins.Top, s.Height)
                     ElseIf TypeOf s Is PageFooter Then
                         s.RaiseFormat()
-                        PlaceAt(s, PageSettings.PaperHeight - PageSettings.Margins.Bottom - s.Height)
+                        PlaceAt(s, PageSettings.PaperHeight - PageSettings.Margins.Bottom - s.Height, s.Height)
                     End If
                 Next
             Next
@@ -335,20 +343,34 @@ Namespace DataDynamics.ActiveReports
             If Not s.Visible Then Return
             Dim bottom As Single = PageSettings.PaperHeight - PageSettings.Margins.Bottom - BandHeight(Of PageFooter)()
             Dim top As Single = PageSettings.Margins.Top + BandHeight(Of PageHeader)()
+            ' The section grows with its tallest text box.
+            Dim height As Single = s.Height
+            For Each c As ARControl In s.Controls
+                If c.Visible AndAlso TypeOf c Is TextBox Then height = Math.Max(height, c.Top + DirectCast(c, TextBox).GrownHeight())
+            Next
             If m_BreakPending OrElse (s.NewPage = NewPage.Before AndAlso m_Y > top) OrElse
-                (m_Y + s.Height > bottom AndAlso m_Y > top) Then
+                (m_Y + height > bottom AndAlso m_Y > top) Then
                 StartPage()
             End If
-            PlaceAt(s, m_Y)
-            m_Y += s.Height
+            PlaceAt(s, m_Y, height)
+            m_Y += height
             If s.NewPage = NewPage.After Then m_BreakPending = True
         End Sub
 
-        ''' <summary>Puts what the section's controls show now on the page, at y.</summary>
-        Private Sub PlaceAt(ByVal s As Section, ByVal y As Single)
+        ''' <summary>
+        ''' Puts what the section's controls show now on the page, at y, with the section grown to
+        ''' height: a text box grows to its text, and to the section's bottom where it reaches it.
+        ''' </summary>
+        Private Sub PlaceAt(ByVal s As Section, ByVal y As Single, ByVal height As Single)
             If Not s.Visible Then Return
             For Each c As ARControl In s.Controls
-                If c.Visible Then m_Page.Items.Add(c.Snapshot(PageSettings.Margins.Left, y))
+                If Not c.Visible Then Continue For
+                Dim item As PageItem = c.Snapshot(PageSettings.Margins.Left, y)
+                If TypeOf c Is TextBox Then
+                    Dim h As Single = If(c.Top + c.Height >= s.Height, height - c.Top, DirectCast(c, TextBox).GrownHeight())
+                    item.Bounds = New RectangleF(item.Bounds.X, item.Bounds.Y, item.Bounds.Width, h)
+                End If
+                m_Page.Items.Add(item)
             Next
         End Sub
 

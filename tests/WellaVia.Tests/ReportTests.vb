@@ -71,6 +71,26 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub TextWiderThanItsCellGrowsTheRow()
+        Start("ReplacerResult")
+        File.WriteAllText(m_strPathTMP & conFileReplacerResult, File.ReadAllText(DataPath("ReplacerResult.tmp")).Replace(",No target", ",Missing in target at the second step"))
+        CopyHeader(m_FilePrintOption.ReplacerResultHeader)
+        Dim r As New rptWellaVia()
+        r.Run(True)
+        Dim items As System.Collections.Generic.List(Of PageItem) = r.Document.Pages(0).Items
+        Dim other As PageItem = items.Find(Function(i) i.Text IsNot Nothing AndAlso i.Text.StartsWith("Missing"))
+        Dim oneLine As PageItem = items.Find(Function(i) i.Text = "Replaced")
+        Assert.True(other.Bounds.Height > oneLine.Bounds.Height)
+        Assert.Contains(vbCrLf, other.Text)
+        ' the row's other cells take the same height
+        Assert.Equal(other.Bounds.Height, items.Find(Function(i) i.Text = "Not replaced").Bounds.Height)
+        Dim words As String() = PageText(r, 0).Replace(vbCrLf, " ").Split(" "c, "|"c)
+        For Each word As String In "Missing in target at the second step".Split(" "c)
+            Assert.Contains(word, words)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub CoverPageComesFirstWithTheChosenRecipient()
         Start("User")
         With m_FilePrintOption

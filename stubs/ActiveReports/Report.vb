@@ -90,12 +90,17 @@ Namespace DataDynamics.ActiveReports
         Protected Function TextItem(ByVal x As Single, ByVal y As Single, ByVal wrap As Boolean) As PageItem
             Dim item As PageItem = NewItem(x, y)
             item.Text = If(Text, "")
-            If wrap AndAlso Font IsNot Nothing Then item.Text = PageItem.WrapText(item.Text, Font, Math.Max(0, Width - 2 * PageItem.Padding))
+            If wrap AndAlso Font IsNot Nothing Then item.Text = WrappedText()
             item.Font = Font
             item.Wrap = wrap
             item.Alignment = StyleValue(Style, "text-align")
             item.BackColor = ParseColor(StyleValue(Style, "background-color"))
             Return item
+        End Function
+
+        ''' <summary>The text in the lines that it wraps to in the control's width.</summary>
+        Friend Function WrappedText() As String
+            Return PageItem.WrapText(If(Text, ""), Font, Math.Max(0, Width - 2 * PageItem.Padding))
         End Function
 
         ''' <summary>The value of one property of a css-like style, or "".</summary>
@@ -132,7 +137,7 @@ Namespace DataDynamics.ActiveReports
         ''' <summary>The height that the box grows to, to hold the lines that its text wraps to.</summary>
         Friend Function GrownHeight() As Single
             If Not MultiLine OrElse Font Is Nothing OrElse String.IsNullOrEmpty(Text) Then Return Height
-            Dim nLines As Integer = PageItem.WrapText(Text, Font, Math.Max(0, Width - 2 * PageItem.Padding)).Split(ControlChars.Lf).Length
+            Dim nLines As Integer = WrappedText().Split(ControlChars.Lf).Length
             Return Math.Max(Height, nLines * Font.GetHeight(72.0!) / 72 + 2 * PageItem.Padding)
         End Function
     End Class

@@ -181,6 +181,7 @@ namespace RDO
 		{
 			lock (this)
 			{
+				if (m_aEventSinkHelpers == null) return;
 				int cnt = m_aEventSinkHelpers.Count;
 				for (int i = 0; (i < cnt); i++)
 				{
@@ -228,6 +229,7 @@ namespace RDO
 		{
 			lock (this)
 			{
+				if (m_aEventSinkHelpers == null) return;
 				int cnt = m_aEventSinkHelpers.Count;
 				for (int i = 0; (i < cnt); i++)
 				{
@@ -269,6 +271,7 @@ namespace RDO
 		{
 			lock (this)
 			{
+				if (m_aEventSinkHelpers == null) return;
 				int cnt = m_aEventSinkHelpers.Count;
 				for (int i = 0; (i < cnt); i++)
 				{
@@ -310,6 +313,7 @@ namespace RDO
 		{
 			lock (this)
 			{
+				if (m_aEventSinkHelpers == null) return;
 				int cnt = m_aEventSinkHelpers.Count;
 				for (int i = 0; (i < cnt); i++)
 				{
@@ -351,6 +355,7 @@ namespace RDO
 		{
 			lock (this)
 			{
+				if (m_aEventSinkHelpers == null) return;
 				int cnt = m_aEventSinkHelpers.Count;
 				for (int i = 0; (i < cnt); i++)
 				{
@@ -392,6 +397,7 @@ namespace RDO
 		{
 			lock (this)
 			{
+				if (m_aEventSinkHelpers == null) return;
 				int cnt = m_aEventSinkHelpers.Count;
 				for (int i = 0; (i < cnt); i++)
 				{
@@ -433,6 +439,7 @@ namespace RDO
 		{
 			lock (this)
 			{
+				if (m_aEventSinkHelpers == null) return;
 				int cnt = m_aEventSinkHelpers.Count;
 				for (int i = 0; (i < cnt); i++)
 				{
@@ -474,6 +481,7 @@ namespace RDO
 		{
 			lock (this)
 			{
+				if (m_aEventSinkHelpers == null) return;
 				int cnt = m_aEventSinkHelpers.Count;
 				for (int i = 0; (i < cnt); i++)
 				{

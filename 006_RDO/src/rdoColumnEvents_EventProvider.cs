@@ -58,6 +58,7 @@ namespace RDO
             try 
             {
 
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i=0; i<count; i++) {
                     rdoColumnEvents_SinkHelper tmp = (rdoColumnEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -118,6 +119,7 @@ namespace RDO
             try 
             {
 
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i=0; i<count; i++) {
                     rdoColumnEvents_SinkHelper tmp = (rdoColumnEvents_SinkHelper)m_aEventSinkHelpers[i];

@@ -64,6 +64,7 @@ namespace RDO
             {
 
                 // count is read before any removal and not refreshed.
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i=0; i<count; i++) {
                     rdoConnectionEvents_SinkHelper tmp = (rdoConnectionEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -128,6 +129,7 @@ namespace RDO
             try 
             {
 
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i=0; i<count; i++) {
                     rdoConnectionEvents_SinkHelper tmp = (rdoConnectionEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -187,6 +189,7 @@ namespace RDO
             try 
             {
 
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i=0; i<count; i++) {
                     rdoConnectionEvents_SinkHelper tmp = (rdoConnectionEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -245,6 +248,7 @@ namespace RDO
             {
 
                 // Snapshot of the list size, used only to detect the last sink.
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i=0; i<count; i++) {
                     rdoConnectionEvents_SinkHelper tmp = (rdoConnectionEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -300,6 +304,7 @@ namespace RDO
             try 
             {
 
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i=0; i<count; i++) {
                     rdoConnectionEvents_SinkHelper tmp = (rdoConnectionEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -355,6 +360,7 @@ namespace RDO
             try 
             {
 
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i=0; i<count; i++) {
                     rdoConnectionEvents_SinkHelper tmp = (rdoConnectionEvents_SinkHelper)m_aEventSinkHelpers[i];

@@ -56,6 +56,7 @@ namespace RDO
             try 
             {
 
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i=0; i<count; i++) {
                     rdoEngineEvents_SinkHelper tmp = (rdoEngineEvents_SinkHelper)m_aEventSinkHelpers[i];

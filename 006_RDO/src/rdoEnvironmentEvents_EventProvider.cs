@@ -63,6 +63,7 @@ namespace RDO
 
                 // count is taken before RemoveAt, so count <= 1 below means the list has just
                 // become empty.
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i=0; i<count; i++) {
                     rdoEnvironmentEvents_SinkHelper tmp = (rdoEnvironmentEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -123,6 +124,7 @@ namespace RDO
             try 
             {
 
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i=0; i<count; i++) {
                     rdoEnvironmentEvents_SinkHelper tmp = (rdoEnvironmentEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -178,6 +180,7 @@ namespace RDO
             try 
             {
 
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i=0; i<count; i++) {
                     rdoEnvironmentEvents_SinkHelper tmp = (rdoEnvironmentEvents_SinkHelper)m_aEventSinkHelpers[i];

@@ -149,6 +149,7 @@ namespace ConnectionDesignerRunMode {
             {
                 // The count is taken before RemoveAt. Once an item is removed, this bound is
                 // stale, which is why the loop exits with break.
+                if (m_aEventSinkHelpers == null) return;
                 int numHelpers = m_aEventSinkHelpers.Count;
                 for ( int i = 0; i < numHelpers; ++i )
                 {
@@ -198,6 +199,7 @@ namespace ConnectionDesignerRunMode {
         {
             lock(this)
             {
+                if (m_aEventSinkHelpers == null) return;
                 int numHelpers = m_aEventSinkHelpers.Count;
                 for ( int i = 0; i < numHelpers; ++i )
                 {
@@ -239,6 +241,7 @@ namespace ConnectionDesignerRunMode {
         {
             lock(this)
             {
+                if (m_aEventSinkHelpers == null) return;
                 int numHelpers = m_aEventSinkHelpers.Count;
                 for ( int i = 0; i < numHelpers; ++i )
                 {
@@ -280,6 +283,7 @@ namespace ConnectionDesignerRunMode {
         {
             lock(this)
             {
+                if (m_aEventSinkHelpers == null) return;
                 int numHelpers = m_aEventSinkHelpers.Count;
                 for ( int i = 0; i < numHelpers; ++i )
                 {
@@ -321,6 +325,7 @@ namespace ConnectionDesignerRunMode {
         {
             lock(this)
             {
+                if (m_aEventSinkHelpers == null) return;
                 int numHelpers = m_aEventSinkHelpers.Count;
                 for ( int i = 0; i < numHelpers; ++i )
                 {
@@ -362,6 +367,7 @@ namespace ConnectionDesignerRunMode {
         {
             lock(this)
             {
+                if (m_aEventSinkHelpers == null) return;
                 int numHelpers = m_aEventSinkHelpers.Count;
                 for ( int i = 0; i < numHelpers; ++i )
                 {

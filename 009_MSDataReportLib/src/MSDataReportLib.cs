@@ -77,6 +77,7 @@ namespace MSDataReportLib {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
+                    if (this.m_aEventSinkHelpers == null) return;
                     int tempmax = this.m_aEventSinkHelpers.Count;
                     for (int tempi = 0; (tempi < tempmax); tempi++) {
                         MSDataReportLib.DMSDataReportEvents_SinkHelper helper = (MSDataReportLib.DMSDataReportEvents_SinkHelper)this.m_aEventSinkHelpers[tempi];
@@ -128,6 +129,7 @@ namespace MSDataReportLib {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
+                    if (this.m_aEventSinkHelpers == null) return;
                     int tempmax = this.m_aEventSinkHelpers.Count;
                     for (int tempi = 0; (tempi < tempmax); tempi++) {
                         MSDataReportLib.DMSDataReportEvents_SinkHelper helper = (MSDataReportLib.DMSDataReportEvents_SinkHelper)this.m_aEventSinkHelpers[tempi];
@@ -170,6 +172,7 @@ namespace MSDataReportLib {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
+                    if (this.m_aEventSinkHelpers == null) return;
                     int tempmax = this.m_aEventSinkHelpers.Count;
                     for (int tempi = 0; (tempi < tempmax); tempi++) {
                         MSDataReportLib.DMSDataReportEvents_SinkHelper helper = (MSDataReportLib.DMSDataReportEvents_SinkHelper)this.m_aEventSinkHelpers[tempi];

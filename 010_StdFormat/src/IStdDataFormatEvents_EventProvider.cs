@@ -63,6 +63,7 @@ namespace StdFormat
 				lock(this){
 					// The count is taken before RemoveAt. The break right after removal means no
 					// index past the removed item is read.
+					if (m_aEventSinkHelpers == null) return;
 					int size = m_aEventSinkHelpers.Count;
 					for(int i=0; i<size; i++){
 						IStdDataFormatEvents_SinkHelper helper=(IStdDataFormatEvents_SinkHelper)(m_aEventSinkHelpers[i]);
@@ -98,6 +99,7 @@ namespace StdFormat
 			}
 			remove {
 				lock(this){
+					if (m_aEventSinkHelpers == null) return;
 					int size = m_aEventSinkHelpers.Count;
 					for(int i=0; i<size; i++){
 						IStdDataFormatEvents_SinkHelper helper=(IStdDataFormatEvents_SinkHelper)(m_aEventSinkHelpers[i]);
@@ -129,6 +131,7 @@ namespace StdFormat
 			}
 			remove {
 				lock(this){
+					if (m_aEventSinkHelpers == null) return;
 					int size = m_aEventSinkHelpers.Count;
 					for(int i=0; i<size; i++){
 						IStdDataFormatEvents_SinkHelper helper=(IStdDataFormatEvents_SinkHelper)(m_aEventSinkHelpers[i]);

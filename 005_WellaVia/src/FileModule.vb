@@ -481,7 +481,7 @@ Friend Module FileModule
                     End If
 
                 Case "CursolInfo3"
-                    If (m_FileTrace.CursolSelect > 0) Then
+                    If (m_FileTrace.CursolSelect > 2) Then
                         m_FileTrace.CursolInfo3.CurA = GetNextParam(strLine)
                         m_FileTrace.CursolInfo3.CurB = GetNextParam(strLine)
                         m_FileTrace.CursolInfo3.B_A = GetNextParam(strLine)

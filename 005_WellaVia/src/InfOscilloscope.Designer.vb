@@ -277,7 +277,7 @@ Option Explicit On
         '
         Me.Line5.BackColor = System.Drawing.SystemColors.WindowText
         Me.Line5.Visible = True
-        Me.Line5.Location = New System.Drawing.Point(-4973, 78)
+        Me.Line5.Location = New System.Drawing.Point(27, 78)
         Me.Line5.Width = 292
         Me.Line5.Height = 1
         Me.Line5.Name = "Line5"
@@ -286,7 +286,7 @@ Option Explicit On
         '
         Me.Line4.BackColor = System.Drawing.SystemColors.WindowText
         Me.Line4.Visible = True
-        Me.Line4.Location = New System.Drawing.Point(-4973, 32)
+        Me.Line4.Location = New System.Drawing.Point(27, 32)
         Me.Line4.Width = 292
         Me.Line4.Height = 1
         Me.Line4.Name = "Line4"
@@ -295,7 +295,7 @@ Option Explicit On
         '
         Me.Line3.BackColor = System.Drawing.SystemColors.WindowText
         Me.Line3.Visible = True
-        Me.Line3.Location = New System.Drawing.Point(-4973, 158)
+        Me.Line3.Location = New System.Drawing.Point(27, 158)
         Me.Line3.Width = 292
         Me.Line3.Height = 1
         Me.Line3.Name = "Line3"

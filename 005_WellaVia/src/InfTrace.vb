@@ -241,6 +241,8 @@ Friend Class InfTrace
         Label2.Font = VB6.FontChangeSize(Label2.Font, CDec(m_strStringRes(141)))
         Label3.Font = VB6.FontChangeSize(Label3.Font, CDec(m_strStringRes(141)))
         Label4.Font = VB6.FontChangeSize(Label4.Font, CDec(m_strStringRes(141)))
+        Label5.Font = VB6.FontChangeSize(Label5.Font, CDec(m_strStringRes(141)))
+        Label6.Font = VB6.FontChangeSize(Label6.Font, CDec(m_strStringRes(141)))
         SSTab1.Font = VB6.FontChangeSize(SSTab1.Font, CDec(m_strStringRes(141)))
         txtTitle.Font = VB6.FontChangeSize(txtTitle.Font, CDec(m_strStringRes(141)))
         chkItemOverlap.Font = VB6.FontChangeSize(chkItemUser(i).Font, CDec(m_strStringRes(141)))

@@ -19,8 +19,9 @@ Module MainModule
 
         ' At most four arguments are kept, in CmdParam(1) to CmdParam(4).
         CmdParam = GetCommandLine(4)
-        ' DspError always ends the program, so nothing after it runs when no argument is given.
-        If UBound(CmdParam) < 1 Then
+        ' DspError always ends the program, so nothing after it runs when fewer than four arguments
+        ' are given.
+        If UBound(CmdParam) < 4 Then
             Call DspError(1)
         End If
         ' m_application must be set before GetFilePath, which only accepts the value 1.
@@ -168,6 +169,8 @@ Module MainModule
     ''' </summary>
     Sub DspError(ByRef ErrNo As Short)
         Dim strError As Object
+        ' Before the language file is read there is no message to show, and the program just ends.
+        If m_strStringRes Is Nothing Then Call EndPG()
         strError = New Object() {m_strStringRes(103), m_strStringRes(104), m_strStringRes(105), m_strStringRes(106), m_strStringRes(107), m_strStringRes(108), m_strStringRes(109), m_strStringRes(110), m_strStringRes(111), m_strStringRes(112), m_strStringRes(113), m_strStringRes(114), m_strStringRes(115), m_strStringRes(116), m_strStringRes(117), m_strStringRes(118), m_strStringRes(119), m_strStringRes(120), m_strStringRes(121), m_strStringRes(122), m_strStringRes(123), m_strStringRes(137)}
 
         Beep()
@@ -727,7 +730,9 @@ errrtn:
         If strWork <> vbNullString Then
             bytes = utf8.GetBytes(strBuff)
             If bytes.Length > nByteCnt Then
-                strWork = utf8.GetString(bytes, 0, nByteCnt)
+                ' A double-byte character that the limit cuts in half is left out whole.
+                Dim chars(nByteCnt) As Char
+                strWork = New String(chars, 0, utf8.GetDecoder().GetChars(bytes, 0, nByteCnt, chars, 0, False))
             End If
         End If
         CutString = strWork

@@ -113,5 +113,6 @@ Public Class PrintPreview
 			ActRpViewer.Document.Printer.PrinterSettings.Copies = MyPrintDialog.PrinterSettings.Copies
 			ActRpViewer.Document.Print(False, False, False)
 		End If
+		MyPrintDialog.Dispose()
 	End Sub
 End Class

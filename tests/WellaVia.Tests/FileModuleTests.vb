@@ -65,10 +65,11 @@ Public Class FileModuleTests
     Public Sub TraceReaderClearsWhatTheFileLacks()
         Load("Trace.tmp")
         SetDataTbl_Trace()
-        LoadLines("File-Spec,3", "CursolSelect,1", "CursolInfo1,1,2,1,Time")
+        LoadLines("File-Spec,3", "CursolSelect,1", "CursolInfo1,1,2,1,Time", "CursolInfo3,3,4,1,Speed")
         Assert.NotEqual(0, SetDataTbl_Trace())
         Assert.Equal("", m_FileTrace.EdgeType.Value)
         Assert.Equal("", m_FileTrace.CursolInfo2.Name)
+        Assert.Equal("", m_FileTrace.CursolInfo3.Name)
         Assert.Equal("Time", m_FileTrace.CursolInfo1.Name)
     End Sub
 

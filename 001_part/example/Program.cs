@@ -46,7 +46,7 @@ internal static class Program
         Show("value 250 (the range stays)", container);
         Module.GaugeWndRedraw(p);
         Console.WriteLine("redrawn");
-        Module.FreeHandle((an*)(window + 84));
+        Module.FreeHandle((GaugeHandleSlot*)(window + 84));
         Console.WriteLine("handle freed: slot " + *(int*)(window + 84));
         Marshal.FreeHGlobal(memory);
     }

@@ -6,7 +6,7 @@ internal static partial class Module
 {
 	[SuppressUnmanagedCodeSecurity]
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
-	public unsafe extern static void dp(CDwGaugeWnd* p0, tagRECT* p1, CWnd* p2);
+	public unsafe extern static void CreateGaugeWnd(CDwGaugeWnd* p0, tagRECT* p1, CWnd* p2);
 
 	[SuppressUnmanagedCodeSecurity]
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]

@@ -40,7 +40,7 @@ internal static partial class Module
 	[SuppressUnmanagedCodeSecurity]
 	[SpecialName]
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
-	public unsafe extern static ATL.e* ConstructString(ATL.e* p0);
+	public unsafe extern static ATL.CStringT* ConstructString(ATL.CStringT* p0);
 
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
 	[SuppressUnmanagedCodeSecurity]
@@ -56,11 +56,11 @@ internal static partial class Module
 
 	[SuppressUnmanagedCodeSecurity]
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
-	public unsafe extern static int GetStringLength(ATL.s* p0);
+	public unsafe extern static int GetStringLength(ATL.CSimpleStringT* p0);
 
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
 	[SuppressUnmanagedCodeSecurity]
-	public unsafe extern static sbyte* GetStringBuffer(ATL.s* p0);
+	public unsafe extern static sbyte* GetStringBuffer(ATL.CSimpleStringT* p0);
 
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
 	[SuppressUnmanagedCodeSecurity]
@@ -117,12 +117,12 @@ internal static partial class Module
 
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
 	[SuppressUnmanagedCodeSecurity]
-	public unsafe extern static void DestroyString(ATL.e* p0);
+	public unsafe extern static void DestroyString(ATL.CStringT* p0);
 
 	[SuppressUnmanagedCodeSecurity]
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
 	[SpecialName]
-	public unsafe extern static ATL.e* ConstructString(ATL.e* p0, sbyte* p1);
+	public unsafe extern static ATL.CStringT* ConstructString(ATL.CStringT* p0, sbyte* p1);
 
 	[SuppressUnmanagedCodeSecurity]
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
@@ -151,7 +151,7 @@ internal static partial class Module
 
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
 	[SuppressUnmanagedCodeSecurity]
-	public unsafe extern static ATL.e* AssignString(ATL.e* p0, ATL.e* p1);
+	public unsafe extern static ATL.CStringT* AssignString(ATL.CStringT* p0, ATL.CStringT* p1);
 
 	[SuppressUnmanagedCodeSecurity]
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
@@ -168,11 +168,11 @@ internal static partial class Module
 
 	[SuppressUnmanagedCodeSecurity]
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
-	public unsafe extern static void EmptyString(ATL.s* p0);
+	public unsafe extern static void EmptyString(ATL.CSimpleStringT* p0);
 
 	[SuppressUnmanagedCodeSecurity]
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
-	public unsafe extern static ATL.e* AssignString(ATL.e* p0, sbyte* p1);
+	public unsafe extern static ATL.CStringT* AssignString(ATL.CStringT* p0, sbyte* p1);
 
 	[SuppressUnmanagedCodeSecurity]
 	[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.Unmanaged)]
@@ -274,15 +274,15 @@ internal static partial class Module
 
 	public unsafe static void BaseWndSetTitle(CDwGaugeBaseWnd* p, sbyte* lpstr, sbyte* lpstrShort)
 	{
-		AssignString((ATL.e*)((byte*)p + 92), lpstr);
+		AssignString((ATL.CStringT*)((byte*)p + 92), lpstr);
 		// A null short title empties the stored string instead of passing null on to AssignString.
 		if (lpstrShort == null)
 		{
-			EmptyString((ATL.s*)((byte*)p + 96));
+			EmptyString((ATL.CSimpleStringT*)((byte*)p + 96));
 		}
 		else
 		{
-			AssignString((ATL.e*)((byte*)p + 96), lpstrShort);
+			AssignString((ATL.CStringT*)((byte*)p + 96), lpstrShort);
 		}
 	}
 
@@ -335,16 +335,15 @@ internal static partial class Module
 
 	public unsafe static void GaugeWndCreate(CDwGaugeWnd* p, tagRECT* lpRect, CWnd* pParent)
 	{
-		dp(p, lpRect, pParent);
+		CreateGaugeWnd(p, lpRect, pParent);
 	}
 
 	public unsafe static void GaugeWndOnDestroy(CDwGaugeWnd* p)
 	{
 		WndOnDestroy((CWnd*)p);
-		IntPtr intPtr = default(IntPtr);
 		// The handle is not freed here; only its target is cleared after the window's own destroy
 		// handling has run. Freeing is left to FreeHandle.
-		intPtr = new IntPtr(*(int*)((byte*)p + 84));
+		IntPtr intPtr = new IntPtr(*(int*)((byte*)p + 84));
 		GCHandle handle = (GCHandle)intPtr;
 		handle.Target = null;
 	}
@@ -356,14 +355,11 @@ internal static partial class Module
 	/// </summary>
 	public unsafe static void GaugeWndSetValue(CDwGaugeWnd* p, double dblValue)
 	{
-		IntPtr intPtr = default(IntPtr);
-		intPtr = new IntPtr(*(int*)((byte*)p + 84));
+		IntPtr intPtr = new IntPtr(*(int*)((byte*)p + 84));
 		GCHandle handle = (GCHandle)intPtr;
 		GaugeContainer gaugeContainer = (GaugeContainer)handle.Target;
-		object obj = ((NamedCollection)gaugeContainer.CircularGauges).GetByIndex(0);
-		CircularGauge circularGauge = obj as CircularGauge;
-		object obj2 = ((NamedCollection)circularGauge.Pointers).GetByName("Pointer1");
-		CircularPointer circularPointer = obj2 as CircularPointer;
+		CircularGauge circularGauge = gaugeContainer.CircularGauges.GetByIndex(0) as CircularGauge;
+		CircularPointer circularPointer = circularGauge.Pointers.GetByName("Pointer1") as CircularPointer;
 		if (circularPointer != null)
 		{
 			circularPointer.Value = dblValue;
@@ -376,8 +372,7 @@ internal static partial class Module
 		// name lookup must still match "NumericIndicator1".
 		if (numericIndicators.Count != 0)
 		{
-			object obj3 = ((NamedCollection)numericIndicators).GetByName("NumericIndicator1");
-			NumericIndicator numericIndicator = obj3 as NumericIndicator;
+			NumericIndicator numericIndicator = numericIndicators.GetByName("NumericIndicator1") as NumericIndicator;
 			if (numericIndicator != null)
 			{
 				numericIndicator.Value = dblValue;
@@ -387,12 +382,10 @@ internal static partial class Module
 
 	public unsafe static void GaugeWndSetPeakHold(CDwGaugeWnd* p, double dblValue)
 	{
-		IntPtr intPtr = default(IntPtr);
-		intPtr = new IntPtr(*(int*)((byte*)p + 84));
+		IntPtr intPtr = new IntPtr(*(int*)((byte*)p + 84));
 		GCHandle handle = (GCHandle)intPtr;
-		object obj = ((NamedCollection)((GaugeContainer)handle.Target).CircularGauges).GetByIndex(0);
-		object obj2 = ((NamedCollection)(obj as CircularGauge).Pointers).GetByName("PeekHold");
-		CircularPointer circularPointer = obj2 as CircularPointer;
+		CircularGauge circularGauge = ((GaugeContainer)handle.Target).CircularGauges.GetByIndex(0) as CircularGauge;
+		CircularPointer circularPointer = circularGauge.Pointers.GetByName("PeekHold") as CircularPointer;
 		if (circularPointer != null)
 		{
 			circularPointer.Value = dblValue;
@@ -404,12 +397,10 @@ internal static partial class Module
 
 	public unsafe static void GaugeWndSetUnit(CDwGaugeWnd* p, sbyte* lpstrUnit)
 	{
-		IntPtr intPtr = default(IntPtr);
-		intPtr = new IntPtr(*(int*)((byte*)p + 84));
+		IntPtr intPtr = new IntPtr(*(int*)((byte*)p + 84));
 		GCHandle handle = (GCHandle)intPtr;
 		GaugeLabelCollection labels = ((GaugeContainer)handle.Target).Labels;
-		object obj = ((NamedCollection)labels).GetByName("Unit");
-		GaugeLabel gaugeLabel = obj as GaugeLabel;
+		GaugeLabel gaugeLabel = labels.GetByName("Unit") as GaugeLabel;
 		if (gaugeLabel != null)
 		{
 			// The unit is read as a null-terminated ANSI string. The label must be named "Unit",
@@ -420,29 +411,23 @@ internal static partial class Module
 
 	public unsafe static void GaugeWndSetRange(CDwGaugeWnd* p, double dblMin, double dblMax)
 	{
-		IntPtr intPtr = default(IntPtr);
-		intPtr = new IntPtr(*(int*)((byte*)p + 84));
+		IntPtr intPtr = new IntPtr(*(int*)((byte*)p + 84));
 		GCHandle handle = (GCHandle)intPtr;
-		object obj = ((NamedCollection)((GaugeContainer)handle.Target).CircularGauges).GetByIndex(0);
-		object obj2 = ((NamedCollection)(obj as CircularGauge).Scales).GetByName("Scale");
-		CircularScale circularScale = obj2 as CircularScale;
+		CircularGauge circularGauge = ((GaugeContainer)handle.Target).CircularGauges.GetByIndex(0) as CircularGauge;
+		CircularScale circularScale = circularGauge.Scales.GetByName("Scale") as CircularScale;
 		if (circularScale != null)
 		{
-			((ScaleBase)circularScale).Minimum = dblMin;
-			((ScaleBase)circularScale).Maximum = dblMax;
+			circularScale.Minimum = dblMin;
+			circularScale.Maximum = dblMax;
 		}
 		*(int*)((byte*)p + 92) = 0;
 	}
 
 	public unsafe static void GaugeWndResize(CDwGaugeWnd* p, int cx, int cy)
 	{
-		IntPtr intPtr = default(IntPtr);
-		intPtr = new IntPtr(*(int*)((byte*)p + 84));
-		IntPtr handle;
-		GCHandle handle2 = (GCHandle)intPtr;
-		handle = ((Control)handle2.Target).Handle;
-		void* pointer = handle.ToPointer();
-		HWND__* ptr = (HWND__*)pointer;
+		IntPtr intPtr = new IntPtr(*(int*)((byte*)p + 84));
+		GCHandle handle = (GCHandle)intPtr;
+		HWND__* ptr = (HWND__*)((Control)handle.Target).Handle.ToPointer();
 		// Places the gauge control at the top-left of its parent's client area with the given
 		// size. The final 1 asks Windows to repaint after the move.
 		MoveWindow(ptr, 0, 0, cx, cy, 1);
@@ -458,17 +443,15 @@ internal static partial class Module
 	{
 		if (*(int*)((byte*)p + 92) != 0)
 		{
-			IntPtr intPtr = default(IntPtr);
-			intPtr = new IntPtr(*(int*)((byte*)p + 84));
+			IntPtr intPtr = new IntPtr(*(int*)((byte*)p + 84));
 			GCHandle handle = (GCHandle)intPtr;
-			object obj = ((NamedCollection)((GaugeContainer)handle.Target).CircularGauges).GetByIndex(0);
-			object obj2 = ((NamedCollection)(obj as CircularGauge).Scales).GetByName("Scale");
-			CircularScale circularScale = obj2 as CircularScale;
+			CircularGauge circularGauge = ((GaugeContainer)handle.Target).CircularGauges.GetByIndex(0) as CircularGauge;
+			CircularScale circularScale = circularGauge.Scales.GetByName("Scale") as CircularScale;
 			if (circularScale != null)
 			{
 				if (dblValue >= 0.0)
 				{
-					if (((ScaleBase)circularScale).Maximum < dblValue)
+					if (circularScale.Maximum < dblValue)
 					{
 						// The new maximum is 1.2 times the value, truncated and then rounded up to
 						// a multiple of 10. For 43: 51.6 becomes 51, then 61, then 60. For 50: 60
@@ -478,10 +461,10 @@ internal static partial class Module
 						{
 							num = num + 10;
 						}
-						((ScaleBase)circularScale).Maximum = (double)(num / 10 * 10);
+						circularScale.Maximum = num / 10 * 10;
 					}
 				}
-				else if (((ScaleBase)circularScale).Minimum > dblValue)
+				else if (circularScale.Minimum > dblValue)
 				{
 					// The new minimum mirrors the maximum: 1.2 times the value, truncated toward
 					// zero, then pushed down to a multiple of 10. For -43: -51.6 becomes -51, then
@@ -500,7 +483,7 @@ internal static partial class Module
 					{
 						num = -10;
 					}
-					((ScaleBase)circularScale).Minimum = (double)num;
+					circularScale.Minimum = num;
 				}
 			}
 		}
@@ -536,19 +519,15 @@ internal static partial class Module
 
 	public unsafe static void GaugeWndRedraw(CDwGaugeWnd* p)
 	{
-		IntPtr intPtr = default(IntPtr);
-		intPtr = new IntPtr(*(int*)((byte*)p + 84));
+		IntPtr intPtr = new IntPtr(*(int*)((byte*)p + 84));
 		GCHandle handle = (GCHandle)intPtr;
 		((Control)handle.Target).Invalidate(true);
 	}
 
-	public unsafe static void FreeHandle(an* p)
+	public unsafe static void FreeHandle(GaugeHandleSlot* p)
 	{
-		GCHandle handle;
-		IntPtr intPtr = default(IntPtr);
-		intPtr = new IntPtr(*(int*)p);
-		GCHandle handle2 = (GCHandle)intPtr;
-		handle = handle2;
+		IntPtr intPtr = new IntPtr(*(int*)p);
+		GCHandle handle = (GCHandle)intPtr;
 		// The slot is zeroed after Free so it no longer holds the value of a released handle.
 		handle.Free();
 		*(int*)p = 0;

@@ -16,7 +16,7 @@ internal struct CDwGaugeWnd { }             // GCHandle 84, type 88, widening fl
 internal struct AFX_MODULE_STATE { }        // the fields at 28 to 44 that ExtRawDllMain shifts
 
 [StructLayout(LayoutKind.Sequential, Size = 4)]
-internal struct an { }                      // a slot holding a GCHandle
+internal struct GaugeHandleSlot { }         // a slot holding a GCHandle
 
 [StructLayout(LayoutKind.Sequential, Size = 16)]
 internal struct tagRECT { }
@@ -44,8 +44,8 @@ internal struct CBrush { }
 internal static class ATL
 {
     [StructLayout(LayoutKind.Sequential, Size = 4)]
-    internal struct e { }                   // a CString
+    internal struct CStringT { }            // a CString
 
     [StructLayout(LayoutKind.Sequential, Size = 4)]
-    internal struct s { }                   // a CString's simple-string base
+    internal struct CSimpleStringT { }      // a CString's simple-string base
 }

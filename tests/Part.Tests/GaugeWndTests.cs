@@ -24,7 +24,7 @@ public unsafe class GaugeWndTests : IDisposable
 
     public void Dispose()
     {
-        Module.FreeHandle((an*)(Window + 84));
+        Module.FreeHandle((GaugeHandleSlot*)(Window + 84));
         Marshal.FreeHGlobal(memory);
     }
 

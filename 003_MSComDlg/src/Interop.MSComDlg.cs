@@ -30,12 +30,10 @@ namespace MSComDlg
         /// </summary>
         private void Init()
         {
-            System.Runtime.InteropServices.UCOMIConnectionPoint tmp = null;
             // Looks up the connection point for the event interface by its id; this id must match
             // the one the control exposes.
-            System.Guid tmp2 = new System.Guid("F9043C87-F6F2-101A-A3C9-08002B2F49FB");
-            this.m_ConnectionPointContainer.FindConnectionPoint (ref tmp2, out tmp);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(tmp));
+            System.Guid eventsIid = new System.Guid("F9043C87-F6F2-101A-A3C9-08002B2F49FB");
+            this.m_ConnectionPointContainer.FindConnectionPoint (ref eventsIid, out this.m_ConnectionPoint);
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
         

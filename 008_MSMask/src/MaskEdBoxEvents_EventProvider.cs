@@ -40,7 +40,7 @@ namespace MSMask
 			// This line runs only if FindConnectionPoint succeeded, because a failure HRESULT
 			// surfaces as an exception. In that case m_ConnectionPoint stays null, and the next
 			// add calls Init again.
-			m_ConnectionPoint = (UCOMIConnectionPoint)tmpConnectionPoint;
+			m_ConnectionPoint = tmpConnectionPoint;
 
 			// Create the connection point sink list.
 			m_aEventSinkHelpers = new ArrayList();

@@ -44,8 +44,7 @@ namespace MSDataReportLib {
         /// </summary>
         void Init() {
             System.Runtime.InteropServices.UCOMIConnectionPoint tempConnectionPoint = null;
-            System.Guid tempGUID;
-            tempGUID = new System.Guid(new System.Byte[] { 0x45, 0x38, 0xE9, 0x78, 0xFD, 0x85, 0xD0, 0x11, 0x84, 0x87, 0x00, 0xA0, 0xC9, 0x0D, 0xC8, 0xA9 });
+            System.Guid tempGUID = new System.Guid(new System.Byte[] { 0x45, 0x38, 0xE9, 0x78, 0xFD, 0x85, 0xD0, 0x11, 0x84, 0x87, 0x00, 0xA0, 0xC9, 0x0D, 0xC8, 0xA9 });
             // Every later add and remove goes through the connection point found here.
             this.m_ConnectionPointContainer.FindConnectionPoint(ref tempGUID, out tempConnectionPoint);
             this.m_ConnectionPoint = tempConnectionPoint;

@@ -23,17 +23,12 @@ namespace StdFormat
 		void Init()
 		{
 			UCOMIConnectionPoint tmp=null;
-			Guid g;
-			unchecked
-			{
-				// ID of the outgoing event interface, in the byte layout that the Guid(byte[])
-				// constructor takes.
-				byte[] bGuid=new byte[16] {	(byte)0xd0, (byte)0x3e, (byte)0xf1, (byte)0xc2, 
-						(byte)0xb0, (byte)0x91, (byte)0xd0, (byte)0x11, 
-						(byte)0x94, (byte)0x84, (byte)0x0, (byte)0xa0, 
-						(byte)0xc9, (byte)0x11, (byte)0x10, (byte)0xed } ;
-				g = new Guid( bGuid );
-			}
+			// ID of the outgoing event interface, in the byte layout that the Guid(byte[])
+			// constructor takes.
+			Guid g = new Guid(new byte[16] {	0xd0, 0x3e, 0xf1, 0xc2, 
+					0xb0, 0x91, 0xd0, 0x11, 
+					0x94, 0x84, 0x0, 0xa0, 
+					0xc9, 0x11, 0x10, 0xed } );
 			
 			m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
 			m_ConnectionPoint=tmp;

@@ -113,7 +113,7 @@ namespace ConnectionDesignerRunMode {
             UCOMIConnectionPoint pCP = null;
             System.Guid guid = new System.Guid(new byte[] {0xbd,0xdf,0x39,0x8b,0x47,0x36,0xcf,0x11,0x81,0x4a,0x00,0xaa,0x00,0xa4,0x0c,0x25});
             m_ConnectionPointContainer.FindConnectionPoint( ref guid, out pCP );
-            m_ConnectionPoint = (UCOMIConnectionPoint)pCP;
+            m_ConnectionPoint = pCP;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 

@@ -144,7 +144,7 @@ namespace RDO
 			            12,
 			            37});
 			m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-			m_ConnectionPoint = ((System.Runtime.InteropServices.UCOMIConnectionPoint) (pCP));
+			m_ConnectionPoint = pCP;
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 		

@@ -21,7 +21,7 @@ namespace RDO
             // exposes.
             Guid rguid = new Guid(new byte[] { 0xc0, 0xdf, 0x39, 0x8b, 0x47, 0x36, 0xcf, 0x11, 0x81, 0x4a, 0, 0xaa, 0, 0xa4, 0xc, 0x25 });
             m_ConnectionPointContainer.FindConnectionPoint(ref rguid, out tmp);
-            m_ConnectionPoint = (UCOMIConnectionPoint)tmp;
+            m_ConnectionPoint = tmp;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
 
         }

@@ -20,7 +20,7 @@ namespace RDO
             // raises.
             Guid rguid = new Guid(new byte[] { 0x43, 0x86, 0, 0xee, 0xa8, 0x64, 0xce, 0x11, 0x92, 0xf, 8, 0, 0x2b, 0x36, 0x9a, 0x33 });
             m_ConnectionPointContainer.FindConnectionPoint(ref rguid, out tmp);
-            m_ConnectionPoint = (UCOMIConnectionPoint)tmp;
+            m_ConnectionPoint = tmp;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
 
         }

@@ -106,7 +106,7 @@ Friend Module FileModule
                     ' the sixth field. The Trace, UserCompare, Oscillo and ReplacerResult header
                     ' lines below use the same order.
                     m_FilePrintOption.UserHeader.Title = CShort(GetNextParam(strLine))              ' ÉoÅ[ÉTÉCÉÑÉWÉáÉì
-                    m_FilePrintOption.UserHeader.Type_Renamed = CShort(GetNextParam(strLine))        ' ï£éÌï \é¶ÉtÉâÉO
+                    m_FilePrintOption.UserHeader.Type = CShort(GetNextParam(strLine))        ' ï£éÌï \é¶ÉtÉâÉO
                     m_FilePrintOption.UserHeader.PrnDate = CShort(GetNextParam(strLine))    ' çÏê¨ì˙éûÉtÉâÉO
                     m_FilePrintOption.UserHeader.FileName = CShort(GetNextParam(strLine))   ' ÉtÉ@ÉCÉãñºÉtÉâÉO
                     m_FilePrintOption.UserHeader.Page = CShort(GetNextParam(strLine))       ' É^ÉCÉgÉãñºÉtÉâÉO
@@ -116,15 +116,15 @@ Friend Module FileModule
                     ' Five CShort flags in fixed order. A line with fewer fields hands an empty
                     ' string to CShort, which raises an exception.
                     m_FilePrintOption.UserOption.Name = CShort(GetNextParam(strLine))
-                    m_FilePrintOption.UserOption.Switch_Renamed = CShort(GetNextParam(strLine))
+                    m_FilePrintOption.UserOption.Switch = CShort(GetNextParam(strLine))
                     m_FilePrintOption.UserOption.Unit = CShort(GetNextParam(strLine))
-                    m_FilePrintOption.UserOption.Default_Renamed = CShort(GetNextParam(strLine))
+                    m_FilePrintOption.UserOption.Default = CShort(GetNextParam(strLine))
                     m_FilePrintOption.UserOption.Comment = CShort(GetNextParam(strLine))
 
                     ' TRACEê›íË
                 Case "TraceHeader"
                     m_FilePrintOption.TraceHeader.Title = CShort(GetNextParam(strLine))             ' ÉoÅ[ÉTÉCÉÑÉWÉáÉì
-                    m_FilePrintOption.TraceHeader.Type_Renamed = CShort(GetNextParam(strLine))       ' ï£éÌï \é¶ÉtÉâÉO
+                    m_FilePrintOption.TraceHeader.Type = CShort(GetNextParam(strLine))       ' ï£éÌï \é¶ÉtÉâÉO
                     m_FilePrintOption.TraceHeader.PrnDate = CShort(GetNextParam(strLine))   ' çÏê¨ì˙éûÉtÉâÉO
                     m_FilePrintOption.TraceHeader.FileName = CShort(GetNextParam(strLine))  ' ÉtÉ@ÉCÉãñºÉtÉâÉO
                     m_FilePrintOption.TraceHeader.Page = CShort(GetNextParam(strLine))      ' É^ÉCÉgÉãñºÉtÉâÉO
@@ -135,9 +135,9 @@ Friend Module FileModule
                     m_FilePrintOption.TraceOption.DataDate = CShort(GetNextParam(strLine))
                     m_FilePrintOption.TraceOption.UserPrm = CShort(GetNextParam(strLine))
                     m_FilePrintOption.TraceOption.Name = CShort(GetNextParam(strLine))
-                    m_FilePrintOption.TraceOption.Switch_Renamed = CShort(GetNextParam(strLine))
+                    m_FilePrintOption.TraceOption.Switch = CShort(GetNextParam(strLine))
                     m_FilePrintOption.TraceOption.Unit = CShort(GetNextParam(strLine))
-                    m_FilePrintOption.TraceOption.Default_Renamed = CShort(GetNextParam(strLine))
+                    m_FilePrintOption.TraceOption.Default = CShort(GetNextParam(strLine))
                     m_FilePrintOption.TraceOption.Comment = CShort(GetNextParam(strLine))
 
                     ' OverlapData is a ninth field, which SavePrintOption writes with File-Spec 2;
@@ -154,7 +154,7 @@ Friend Module FileModule
                     'add start ver4.1 ÉÜÅ[ÉUî‰är
                 Case "UserCompareHeader"
                     m_FilePrintOption.UserCompareHeader.Title = CShort(GetNextParam(strLine))               ' ÉoÅ[ÉTÉCÉÑÉWÉáÉì
-                    m_FilePrintOption.UserCompareHeader.Type_Renamed = CShort(GetNextParam(strLine))       ' ï£éÌï \é¶ÉtÉâÉO
+                    m_FilePrintOption.UserCompareHeader.Type = CShort(GetNextParam(strLine))       ' ï£éÌï \é¶ÉtÉâÉO
                     m_FilePrintOption.UserCompareHeader.PrnDate = CShort(GetNextParam(strLine))   ' çÏê¨ì˙éûÉtÉâÉO
                     m_FilePrintOption.UserCompareHeader.FileName = CShort(GetNextParam(strLine))  ' ÉtÉ@ÉCÉãñºÉtÉâÉO
                     m_FilePrintOption.UserCompareHeader.Page = CShort(GetNextParam(strLine))      ' É^ÉCÉgÉãñºÉtÉâÉO
@@ -163,7 +163,7 @@ Friend Module FileModule
                     ' Oscilloê›íË
                 Case "OscilloHeader"
                     m_FilePrintOption.OscilloHeader.Title = CShort(GetNextParam(strLine))           ' ÉoÅ[ÉTÉCÉÑÉWÉáÉì
-                    m_FilePrintOption.OscilloHeader.Type_Renamed = CShort(GetNextParam(strLine))     ' ï£éÌï \é¶ÉtÉâÉO
+                    m_FilePrintOption.OscilloHeader.Type = CShort(GetNextParam(strLine))     ' ï£éÌï \é¶ÉtÉâÉO
                     m_FilePrintOption.OscilloHeader.PrnDate = CShort(GetNextParam(strLine)) ' çÏê¨ì˙éûÉtÉâÉO
                     m_FilePrintOption.OscilloHeader.FileName = CShort(GetNextParam(strLine)) ' ÉtÉ@ÉCÉãñºÉtÉâÉO
                     m_FilePrintOption.OscilloHeader.Page = CShort(GetNextParam(strLine))    ' É^ÉCÉgÉãñºÉtÉâÉO
@@ -173,14 +173,14 @@ Friend Module FileModule
                     m_FilePrintOption.OscilloOption.MonInfo = CShort(GetNextParam(strLine))
                     m_FilePrintOption.OscilloOption.UserPrm = CShort(GetNextParam(strLine))
                     m_FilePrintOption.OscilloOption.Name = CShort(GetNextParam(strLine))
-                    m_FilePrintOption.OscilloOption.Switch_Renamed = CShort(GetNextParam(strLine))
+                    m_FilePrintOption.OscilloOption.Switch = CShort(GetNextParam(strLine))
                     m_FilePrintOption.OscilloOption.Unit = CShort(GetNextParam(strLine))
-                    m_FilePrintOption.OscilloOption.Default_Renamed = CShort(GetNextParam(strLine))
+                    m_FilePrintOption.OscilloOption.Default = CShort(GetNextParam(strLine))
                     m_FilePrintOption.OscilloOption.Comment = CShort(GetNextParam(strLine))
 
                 Case "ReplacerResult"
                     m_FilePrintOption.ReplacerResultHeader.Title = CShort(GetNextParam(strLine))               ' ÉoÅ[ÉTÉCÉÑÉWÉáÉì
-                    m_FilePrintOption.ReplacerResultHeader.Type_Renamed = CShort(GetNextParam(strLine))       ' ï£éÌï \é¶ÉtÉâÉO
+                    m_FilePrintOption.ReplacerResultHeader.Type = CShort(GetNextParam(strLine))       ' ï£éÌï \é¶ÉtÉâÉO
 
                     m_FilePrintOption.ReplacerResultHeader.PrnDate = CShort(GetNextParam(strLine))   ' çÏê¨ì˙éûÉtÉâÉO
                     m_FilePrintOption.ReplacerResultHeader.FileName = CShort(GetNextParam(strLine))  ' ÉtÉ@ÉCÉãñºÉtÉâÉO
@@ -270,7 +270,7 @@ Friend Module FileModule
                     m_FileUserPrm.UserPrm(nLoop).UserName.Name = strLine
                 Case "UserValue"
                     m_FileUserPrm.UserPrm(nLoop).UserValue.Value = GetNextParam(strLine)
-                    m_FileUserPrm.UserPrm(nLoop).UserValue.Default_Renamed = GetNextParam(strLine)
+                    m_FileUserPrm.UserPrm(nLoop).UserValue.Default = GetNextParam(strLine)
                     m_FileUserPrm.UserPrm(nLoop).UserValue.Unit = GetNextParam(strLine)
                     ' UserValue fills the entry opened by the latest UserName and only then
                     ' advances nLoop. Each UserName must therefore be followed by exactly one
@@ -294,7 +294,7 @@ Friend Module FileModule
                     End If
                     m_FileUserPrm.SwitchPrm(nNumSw).SwitchName.No = GetNextParam(strLine)
                     m_FileUserPrm.SwitchPrm(nNumSw).SwitchName.Value = GetNextParam(strLine)
-                    m_FileUserPrm.SwitchPrm(nNumSw).SwitchName.Default_Renamed = GetNextParam(strLine)
+                    m_FileUserPrm.SwitchPrm(nNumSw).SwitchName.Default = GetNextParam(strLine)
                     m_FileUserPrm.SwitchPrm(nNumSw).SwitchName.Name = strLine
                 Case "Switch0"
                     SetSwitchTbl(m_FileUserPrm.SwitchPrm(nNumSw).Switch0Value, strLine)
@@ -590,7 +590,7 @@ Friend Module FileModule
                     m_FileUserPrm.UserPrm(nLoop).UserName.Name = strLine
                 Case "UserValue"
                     m_FileUserPrm.UserPrm(nLoop).UserValue.Value = GetNextParam(strLine)
-                    m_FileUserPrm.UserPrm(nLoop).UserValue.Default_Renamed = GetNextParam(strLine)
+                    m_FileUserPrm.UserPrm(nLoop).UserValue.Default = GetNextParam(strLine)
                     m_FileUserPrm.UserPrm(nLoop).UserValue.Unit = GetNextParam(strLine)
                     nLoop = nLoop + 1
 
@@ -609,7 +609,7 @@ Friend Module FileModule
                     End If
                     m_FileUserPrm.SwitchPrm(nNumSw).SwitchName.No = GetNextParam(strLine)
                     m_FileUserPrm.SwitchPrm(nNumSw).SwitchName.Value = GetNextParam(strLine)
-                    m_FileUserPrm.SwitchPrm(nNumSw).SwitchName.Default_Renamed = GetNextParam(strLine)
+                    m_FileUserPrm.SwitchPrm(nNumSw).SwitchName.Default = GetNextParam(strLine)
                     m_FileUserPrm.SwitchPrm(nNumSw).SwitchName.Name = strLine
                 Case "Switch0"
                     SetSwitchTbl(m_FileUserPrm.SwitchPrm(nNumSw).Switch0Value, strLine)
@@ -680,12 +680,12 @@ Friend Module FileModule
                 Case "ListHeader"
                     ' ListHeader holds six column titles in fixed order. They are stored as text
                     ' and never converted.
-                    m_FileUserCompare.HEADER_Renamed.Number = GetNextParam(strLine)         'No
-                    m_FileUserCompare.HEADER_Renamed.Name = GetNextParam(strLine)           '√∞ €√—µ∞?
-                    m_FileUserCompare.HEADER_Renamed.Value = GetNextParam(strLine)          '“≤Ôíl(ˆ“äÓèÄí l)
-                    m_FileUserCompare.HEADER_Renamed.Unit = GetNextParam(strLine)           '“≤ÔíPà 
-                    m_FileUserCompare.HEADER_Renamed.DriveValue = GetNextParam(strLine)     '“≤Ôíl(ëºëŒÃ◊Ìœèã)
-                    m_FileUserCompare.HEADER_Renamed.DriveUnit = GetNextParam(strLine)      '“≤ÔíPà (ëºëŒÃ◊Ìœèã)
+                    m_FileUserCompare.Header.Number = GetNextParam(strLine)         'No
+                    m_FileUserCompare.Header.Name = GetNextParam(strLine)           '√∞ €√—µ∞?
+                    m_FileUserCompare.Header.Value = GetNextParam(strLine)          '“≤Ôíl(ˆ“äÓèÄí l)
+                    m_FileUserCompare.Header.Unit = GetNextParam(strLine)           '“≤ÔíPà 
+                    m_FileUserCompare.Header.DriveValue = GetNextParam(strLine)     '“≤Ôíl(ëºëŒÃ◊Ìœèã)
+                    m_FileUserCompare.Header.DriveUnit = GetNextParam(strLine)      '“≤ÔíPà (ëºëŒÃ◊Ìœèã)
                 Case "UserNum"
                     m_FileUserCompare.CompareNum = CShort(strLine)
                     ' ComparePrm gets CompareNum + 1 entries. With UserNum = 4, rows are filled at
@@ -820,7 +820,7 @@ Friend Module FileModule
                     m_FileUserPrm.UserPrm(nLoop).UserName.Name = strLine
                 Case "UserValue"
                     m_FileUserPrm.UserPrm(nLoop).UserValue.Value = GetNextParam(strLine)
-                    m_FileUserPrm.UserPrm(nLoop).UserValue.Default_Renamed = GetNextParam(strLine)
+                    m_FileUserPrm.UserPrm(nLoop).UserValue.Default = GetNextParam(strLine)
                     m_FileUserPrm.UserPrm(nLoop).UserValue.Unit = GetNextParam(strLine)
                     nLoop = nLoop + 1
 
@@ -945,12 +945,12 @@ Friend Module FileModule
                     m_FileReplacerResult.HEADER_DRIVEINFO.strTarget5 = strLine
                     '	add end
                 Case "ListHeader"
-                    m_FileReplacerResult.HEADER_Renamed.strResult = GetNextParam(strLine)
-                    m_FileReplacerResult.HEADER_Renamed.strBaseNo = GetNextParam(strLine)
-                    m_FileReplacerResult.HEADER_Renamed.strBaseValue = GetNextParam(strLine)
-                    m_FileReplacerResult.HEADER_Renamed.strTargetNo = GetNextParam(strLine)
-                    m_FileReplacerResult.HEADER_Renamed.strTargetValue = GetNextParam(strLine)
-                    m_FileReplacerResult.HEADER_Renamed.strOther = GetNextParam(strLine)
+                    m_FileReplacerResult.Header.strResult = GetNextParam(strLine)
+                    m_FileReplacerResult.Header.strBaseNo = GetNextParam(strLine)
+                    m_FileReplacerResult.Header.strBaseValue = GetNextParam(strLine)
+                    m_FileReplacerResult.Header.strTargetNo = GetNextParam(strLine)
+                    m_FileReplacerResult.Header.strTargetValue = GetNextParam(strLine)
+                    m_FileReplacerResult.Header.strOther = GetNextParam(strLine)
                 Case "ReplacerResultNum"
                     m_FileReplacerResult.ReplacerResultNum = CShort(strLine)
                     ' ReplacerResultData gets ReplacerResultNum + 1 entries. With

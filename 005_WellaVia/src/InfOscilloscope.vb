@@ -35,7 +35,7 @@ Friend Class InfOscilloscope
 			txtTitle.Enabled = False
 		End If
 		'機種の印刷
-        chkHeader(1).CheckState = m_FilePrintOption.OscilloHeader.Type_Renamed
+        chkHeader(1).CheckState = m_FilePrintOption.OscilloHeader.Type
 		'時間の印刷
         chkHeader(2).CheckState = m_FilePrintOption.OscilloHeader.PrnDate
 		'ファイル名の印刷
@@ -50,11 +50,11 @@ Friend Class InfOscilloscope
 		'機種名を印刷するかどうか
         chkItemUser(1).CheckState = m_FilePrintOption.OscilloOption.Name
 		'機種のスイッチを印刷するかどうか
-        chkItemUser(2).CheckState = m_FilePrintOption.OscilloOption.Switch_Renamed
+        chkItemUser(2).CheckState = m_FilePrintOption.OscilloOption.Switch
 		'単位を印刷するかどうか
         chkItemUser(3).CheckState = m_FilePrintOption.OscilloOption.Unit
 		'初期設定値
-        chkItemUser(4).CheckState = m_FilePrintOption.OscilloOption.Default_Renamed
+        chkItemUser(4).CheckState = m_FilePrintOption.OscilloOption.Default
 		'コメント
         chkItemEtc.CheckState = m_FilePrintOption.OscilloOption.Comment
 
@@ -148,7 +148,7 @@ Friend Class InfOscilloscope
 				m_FilePrintOption.OscilloHeader.Title = chkHeader(0).CheckState
 				txtTitle.Enabled = (chkHeader(0).CheckState <> System.Windows.Forms.CheckState.Unchecked)
 			Case 1
-				m_FilePrintOption.OscilloHeader.Type_Renamed = chkHeader(1).CheckState
+				m_FilePrintOption.OscilloHeader.Type = chkHeader(1).CheckState
 			Case 2
 				m_FilePrintOption.OscilloHeader.PrnDate = chkHeader(2).CheckState
 			Case 3
@@ -183,11 +183,11 @@ Friend Class InfOscilloscope
 			Case 1
 				m_FilePrintOption.OscilloOption.Name = chkItemUser(1).CheckState
 			Case 2
-				m_FilePrintOption.OscilloOption.Switch_Renamed = chkItemUser(2).CheckState
+				m_FilePrintOption.OscilloOption.Switch = chkItemUser(2).CheckState
 			Case 3
 				m_FilePrintOption.OscilloOption.Unit = chkItemUser(3).CheckState
 			Case 4
-				m_FilePrintOption.OscilloOption.Default_Renamed = chkItemUser(4).CheckState
+				m_FilePrintOption.OscilloOption.Default = chkItemUser(4).CheckState
 		End Select
 	End Sub
 

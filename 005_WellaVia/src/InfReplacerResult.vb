@@ -39,7 +39,7 @@ Partial Friend Class InfReplacerResult
 			txtTitle.Enabled = False
 		End If
 		
-		chkHeader.Item(1).CheckState = m_FilePrintOption.ReplacerResultHeader.Type_Renamed
+		chkHeader.Item(1).CheckState = m_FilePrintOption.ReplacerResultHeader.Type
 		chkHeader.Item(2).CheckState = m_FilePrintOption.ReplacerResultHeader.PrnDate
 		chkHeader.Item(3).CheckState = m_FilePrintOption.ReplacerResultHeader.FileName
 		chkFooter.CheckState = m_FilePrintOption.ReplacerResultHeader.Page
@@ -93,7 +93,7 @@ Partial Friend Class InfReplacerResult
 				m_FilePrintOption.ReplacerResultHeader.Title = chkHeader(0).CheckState
 				txtTitle.Enabled = (chkHeader(0).CheckState <> System.Windows.Forms.CheckState.Unchecked)
 			Case 1
-				m_FilePrintOption.ReplacerResultHeader.Type_Renamed = chkHeader(1).CheckState
+				m_FilePrintOption.ReplacerResultHeader.Type = chkHeader(1).CheckState
 			Case 2
 				m_FilePrintOption.ReplacerResultHeader.PrnDate = chkHeader(2).CheckState
 			Case 3

@@ -56,7 +56,7 @@ Friend Class InfTrace
 
         chkHeader(0).CheckState = m_FilePrintOption.TraceHeader.Title
         txtTitle.Text = m_FilePrintOption.TraceHeader.TitleName
-        chkHeader(1).CheckState = m_FilePrintOption.TraceHeader.Type_Renamed
+        chkHeader(1).CheckState = m_FilePrintOption.TraceHeader.Type
         chkHeader(2).CheckState = m_FilePrintOption.TraceHeader.PrnDate
         chkHeader(3).CheckState = m_FilePrintOption.TraceHeader.FileName
         chkFooter.CheckState = m_FilePrintOption.TraceHeader.Page
@@ -113,9 +113,9 @@ Friend Class InfTrace
 
         chkItemUser(0).CheckState = m_FilePrintOption.TraceOption.UserPrm
         chkItemUser(1).CheckState = m_FilePrintOption.TraceOption.Name
-        chkItemUser(2).CheckState = m_FilePrintOption.TraceOption.Switch_Renamed
+        chkItemUser(2).CheckState = m_FilePrintOption.TraceOption.Switch
         chkItemUser(3).CheckState = m_FilePrintOption.TraceOption.Unit
-        chkItemUser(4).CheckState = m_FilePrintOption.TraceOption.Default_Renamed
+        chkItemUser(4).CheckState = m_FilePrintOption.TraceOption.Default
         chkItemEtc.CheckState = m_FilePrintOption.TraceOption.Comment
 
         ' This must be True before the handler calls below, or they would not apply the loaded
@@ -258,7 +258,7 @@ Friend Class InfTrace
 				m_FilePrintOption.TraceHeader.Title = chkHeader(0).CheckState
 				txtTitle.Enabled = (chkHeader(0).CheckState <> System.Windows.Forms.CheckState.Unchecked)
 			Case 1
-				m_FilePrintOption.TraceHeader.Type_Renamed = chkHeader(1).CheckState
+				m_FilePrintOption.TraceHeader.Type = chkHeader(1).CheckState
 			Case 2
 				m_FilePrintOption.TraceHeader.PrnDate = chkHeader(2).CheckState
 			Case 3
@@ -304,11 +304,11 @@ Friend Class InfTrace
 			Case 1
 				m_FilePrintOption.TraceOption.Name = chkItemUser(1).CheckState
 			Case 2
-				m_FilePrintOption.TraceOption.Switch_Renamed = chkItemUser(2).CheckState
+				m_FilePrintOption.TraceOption.Switch = chkItemUser(2).CheckState
 			Case 3
 				m_FilePrintOption.TraceOption.Unit = chkItemUser(3).CheckState
 			Case 4
-				m_FilePrintOption.TraceOption.Default_Renamed = chkItemUser(4).CheckState
+				m_FilePrintOption.TraceOption.Default = chkItemUser(4).CheckState
 		End Select
 	End Sub
 

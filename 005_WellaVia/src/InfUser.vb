@@ -37,7 +37,7 @@ Friend Class InfUser
 		'--- UserHeader
 		chkHeader(0).CheckState = m_FilePrintOption.UserHeader.Title
 		txtTitle.Text = m_FilePrintOption.UserHeader.TitleName
-		chkHeader(1).CheckState = m_FilePrintOption.UserHeader.Type_Renamed
+		chkHeader(1).CheckState = m_FilePrintOption.UserHeader.Type
 		chkHeader(2).CheckState = m_FilePrintOption.UserHeader.PrnDate
 		chkHeader(3).CheckState = m_FilePrintOption.UserHeader.FileName
 		chkFooter.CheckState = m_FilePrintOption.UserHeader.Page
@@ -45,9 +45,9 @@ Friend Class InfUser
 		'--- UserItem
 		chkItemUser(0).CheckState = m_FilePrintOption.UserOption.Name
 		' chkItemUser(1) is hidden in the designer but still gets its stored state and label.
-		chkItemUser(1).CheckState = m_FilePrintOption.UserOption.Switch_Renamed
+		chkItemUser(1).CheckState = m_FilePrintOption.UserOption.Switch
 		chkItemUser(2).CheckState = m_FilePrintOption.UserOption.Unit
-		chkItemUser(3).CheckState = m_FilePrintOption.UserOption.Default_Renamed
+		chkItemUser(3).CheckState = m_FilePrintOption.UserOption.Default
 		chkItemEtc.CheckState = m_FilePrintOption.UserOption.Comment
 
 		' Set only after every control holds the stored values, so handlers from here on write
@@ -132,7 +132,7 @@ Friend Class InfUser
 				m_FilePrintOption.UserHeader.Title = chkHeader(0).CheckState
 				txtTitle.Enabled = (chkHeader(0).CheckState <> System.Windows.Forms.CheckState.Unchecked)
 			Case 1
-				m_FilePrintOption.UserHeader.Type_Renamed = chkHeader(1).CheckState
+				m_FilePrintOption.UserHeader.Type = chkHeader(1).CheckState
 			Case 2
 				m_FilePrintOption.UserHeader.PrnDate = chkHeader(2).CheckState
 			Case 3
@@ -154,11 +154,11 @@ Friend Class InfUser
 			Case 0
 				m_FilePrintOption.UserOption.Name = chkItemUser(0).CheckState
 			Case 1
-				m_FilePrintOption.UserOption.Switch_Renamed = chkItemUser(1).CheckState
+				m_FilePrintOption.UserOption.Switch = chkItemUser(1).CheckState
 			Case 2
 				m_FilePrintOption.UserOption.Unit = chkItemUser(2).CheckState
 			Case 3
-				m_FilePrintOption.UserOption.Default_Renamed = chkItemUser(3).CheckState
+				m_FilePrintOption.UserOption.Default = chkItemUser(3).CheckState
 		End Select
 	End Sub
 

@@ -24,7 +24,7 @@ Friend Class InfUserCompare
             Else
                 txtTitle.Enabled = False
             End If
-            chkHeader(1).CheckState = .UserCompareHeader.Type_Renamed
+            chkHeader(1).CheckState = .UserCompareHeader.Type
             chkHeader(2).CheckState = .UserCompareHeader.PrnDate
             chkHeader(3).CheckState = .UserCompareHeader.FileName
             chkFooter.CheckState = .UserCompareHeader.Page
@@ -80,7 +80,7 @@ Friend Class InfUserCompare
 				m_FilePrintOption.UserCompareHeader.Title = chkHeader(0).CheckState
 				txtTitle.Enabled = (chkHeader(0).CheckState <> System.Windows.Forms.CheckState.Unchecked)
 			Case 1
-				m_FilePrintOption.UserCompareHeader.Type_Renamed = chkHeader(1).CheckState
+				m_FilePrintOption.UserCompareHeader.Type = chkHeader(1).CheckState
 			Case 2
 				m_FilePrintOption.UserCompareHeader.PrnDate = chkHeader(2).CheckState
 			Case 3

@@ -355,20 +355,20 @@ Module MainModule
         m_FilePrintOption.Greeting = ""
 
         m_FilePrintOption.UserHeader.Title = 1
-        m_FilePrintOption.UserHeader.Type_Renamed = 1
+        m_FilePrintOption.UserHeader.Type = 1
         m_FilePrintOption.UserHeader.PrnDate = 1
         m_FilePrintOption.UserHeader.FileName = 1
         m_FilePrintOption.UserHeader.Page = 1
         m_FilePrintOption.UserHeader.TitleName = m_strStringRes(124)
 
         m_FilePrintOption.UserOption.Name = 1
-        m_FilePrintOption.UserOption.Switch_Renamed = 1
+        m_FilePrintOption.UserOption.Switch = 1
         m_FilePrintOption.UserOption.Unit = 1
-        m_FilePrintOption.UserOption.Default_Renamed = 1
+        m_FilePrintOption.UserOption.Default = 1
         m_FilePrintOption.UserOption.Comment = 0
 
         m_FilePrintOption.TraceHeader.Title = 1
-        m_FilePrintOption.TraceHeader.Type_Renamed = 1
+        m_FilePrintOption.TraceHeader.Type = 1
         m_FilePrintOption.TraceHeader.PrnDate = 1
         m_FilePrintOption.TraceHeader.FileName = 1
         m_FilePrintOption.TraceHeader.Page = 1
@@ -379,20 +379,20 @@ Module MainModule
         m_FilePrintOption.TraceOption.DataDate = 1
         m_FilePrintOption.TraceOption.UserPrm = 0
         m_FilePrintOption.TraceOption.Name = 0
-        m_FilePrintOption.TraceOption.Switch_Renamed = 0
+        m_FilePrintOption.TraceOption.Switch = 0
         m_FilePrintOption.TraceOption.Unit = 0
-        m_FilePrintOption.TraceOption.Default_Renamed = 0
+        m_FilePrintOption.TraceOption.Default = 0
         m_FilePrintOption.TraceOption.Comment = 1
 
         m_FilePrintOption.UserCompareHeader.Title = 1
-        m_FilePrintOption.UserCompareHeader.Type_Renamed = 1
+        m_FilePrintOption.UserCompareHeader.Type = 1
         m_FilePrintOption.UserCompareHeader.PrnDate = 1
         m_FilePrintOption.UserCompareHeader.FileName = 1
         m_FilePrintOption.UserCompareHeader.Page = 1
         m_FilePrintOption.UserCompareHeader.TitleName = m_strStringRes(125)
 
         m_FilePrintOption.OscilloHeader.Title = 1
-        m_FilePrintOption.OscilloHeader.Type_Renamed = 1
+        m_FilePrintOption.OscilloHeader.Type = 1
         m_FilePrintOption.OscilloHeader.PrnDate = 1
         m_FilePrintOption.OscilloHeader.FileName = 1
         m_FilePrintOption.OscilloHeader.Page = 1
@@ -401,14 +401,14 @@ Module MainModule
         m_FilePrintOption.OscilloOption.MonInfo = 1
         m_FilePrintOption.OscilloOption.UserPrm = 1
         m_FilePrintOption.OscilloOption.Name = 1
-        m_FilePrintOption.OscilloOption.Switch_Renamed = 0
+        m_FilePrintOption.OscilloOption.Switch = 0
         m_FilePrintOption.OscilloOption.Unit = 1
-        m_FilePrintOption.OscilloOption.Default_Renamed = 1
+        m_FilePrintOption.OscilloOption.Default = 1
         m_FilePrintOption.OscilloOption.Comment = 1
 
         ' ＤＢＳＴによる置き換え結果印刷の初期化
         m_FilePrintOption.ReplacerResultHeader.Title = 1
-        m_FilePrintOption.ReplacerResultHeader.Type_Renamed = 0
+        m_FilePrintOption.ReplacerResultHeader.Type = 0
         m_FilePrintOption.ReplacerResultHeader.PrnDate = 1
         m_FilePrintOption.ReplacerResultHeader.FileName = 0
         m_FilePrintOption.ReplacerResultHeader.Page = 1
@@ -526,20 +526,20 @@ errrtn:
         PrintLine(1, "Greeting," & ChgCRLF(m_FilePrintOption.Greeting))
 
         Print(1, "UserHeader," & CStr(m_FilePrintOption.UserHeader.Title))
-        Print(1, "," & CStr(m_FilePrintOption.UserHeader.Type_Renamed))
+        Print(1, "," & CStr(m_FilePrintOption.UserHeader.Type))
         Print(1, "," & CStr(m_FilePrintOption.UserHeader.PrnDate))
         Print(1, "," & CStr(m_FilePrintOption.UserHeader.FileName))
         Print(1, "," & CStr(m_FilePrintOption.UserHeader.Page))
         PrintLine(1, "," & m_FilePrintOption.UserHeader.TitleName)
 
         Print(1, "UserOption," & CStr(m_FilePrintOption.UserOption.Name))
-        Print(1, "," & CStr(m_FilePrintOption.UserOption.Switch_Renamed))
+        Print(1, "," & CStr(m_FilePrintOption.UserOption.Switch))
         Print(1, "," & CStr(m_FilePrintOption.UserOption.Unit))
-        Print(1, "," & CStr(m_FilePrintOption.UserOption.Default_Renamed))
+        Print(1, "," & CStr(m_FilePrintOption.UserOption.Default))
         PrintLine(1, "," & CStr(m_FilePrintOption.UserOption.Comment))
 
         Print(1, "TraceHeader," & CStr(m_FilePrintOption.TraceHeader.Title))
-        Print(1, "," & CStr(m_FilePrintOption.TraceHeader.Type_Renamed))
+        Print(1, "," & CStr(m_FilePrintOption.TraceHeader.Type))
         Print(1, "," & CStr(m_FilePrintOption.TraceHeader.PrnDate))
         Print(1, "," & CStr(m_FilePrintOption.TraceHeader.FileName))
         Print(1, "," & CStr(m_FilePrintOption.TraceHeader.Page))
@@ -551,22 +551,22 @@ errrtn:
         Print(1, "," & CStr(m_FilePrintOption.TraceOption.DataDate))
         Print(1, "," & CStr(m_FilePrintOption.TraceOption.UserPrm))
         Print(1, "," & CStr(m_FilePrintOption.TraceOption.Name))
-        Print(1, "," & CStr(m_FilePrintOption.TraceOption.Switch_Renamed))
+        Print(1, "," & CStr(m_FilePrintOption.TraceOption.Switch))
         Print(1, "," & CStr(m_FilePrintOption.TraceOption.Unit))
-        Print(1, "," & CStr(m_FilePrintOption.TraceOption.Default_Renamed))
+        Print(1, "," & CStr(m_FilePrintOption.TraceOption.Default))
         Print(1, "," & CStr(m_FilePrintOption.TraceOption.Comment))
         PrintLine(1, "," & CStr(m_FilePrintOption.TraceOption.OverlapData))
         PrintLine(1, "ColorType," & CStr(m_FilePrintOption.ColorType))
 
         Print(1, "UserCompareHeader," & CStr(m_FilePrintOption.UserCompareHeader.Title))
-        Print(1, "," & CStr(m_FilePrintOption.UserCompareHeader.Type_Renamed))
+        Print(1, "," & CStr(m_FilePrintOption.UserCompareHeader.Type))
         Print(1, "," & CStr(m_FilePrintOption.UserCompareHeader.PrnDate))
         Print(1, "," & CStr(m_FilePrintOption.UserCompareHeader.FileName))
         Print(1, "," & CStr(m_FilePrintOption.UserCompareHeader.Page))
         PrintLine(1, "," & m_FilePrintOption.UserCompareHeader.TitleName)
 
         Print(1, "OscilloHeader," & CStr(m_FilePrintOption.OscilloHeader.Title))
-        Print(1, "," & CStr(m_FilePrintOption.OscilloHeader.Type_Renamed))
+        Print(1, "," & CStr(m_FilePrintOption.OscilloHeader.Type))
         Print(1, "," & CStr(m_FilePrintOption.OscilloHeader.PrnDate))
         Print(1, "," & CStr(m_FilePrintOption.OscilloHeader.FileName))
         Print(1, "," & CStr(m_FilePrintOption.OscilloHeader.Page))
@@ -575,14 +575,14 @@ errrtn:
         Print(1, "OscilloOption," & CStr(m_FilePrintOption.OscilloOption.MonInfo))
         Print(1, "," & CStr(m_FilePrintOption.OscilloOption.UserPrm))
         Print(1, "," & CStr(m_FilePrintOption.OscilloOption.Name))
-        Print(1, "," & CStr(m_FilePrintOption.OscilloOption.Switch_Renamed))
+        Print(1, "," & CStr(m_FilePrintOption.OscilloOption.Switch))
         Print(1, "," & CStr(m_FilePrintOption.OscilloOption.Unit))
-        Print(1, "," & CStr(m_FilePrintOption.OscilloOption.Default_Renamed))
+        Print(1, "," & CStr(m_FilePrintOption.OscilloOption.Default))
         PrintLine(1, "," & CStr(m_FilePrintOption.OscilloOption.Comment))
 
         ' ＤＢＳＴによる置き換え結果印刷
         Print(1, "ReplacerResult," & CStr(m_FilePrintOption.ReplacerResultHeader.Title))
-        Print(1, "," & CStr(m_FilePrintOption.ReplacerResultHeader.Type_Renamed))
+        Print(1, "," & CStr(m_FilePrintOption.ReplacerResultHeader.Type))
         Print(1, "," & CStr(m_FilePrintOption.ReplacerResultHeader.PrnDate))
         Print(1, "," & CStr(m_FilePrintOption.ReplacerResultHeader.FileName))
         Print(1, "," & CStr(m_FilePrintOption.ReplacerResultHeader.Page))
@@ -715,7 +715,7 @@ errrtn:
         m_BaseHeader.PrnDate = src.PrnDate
         m_BaseHeader.Title = src.Title
         m_BaseHeader.TitleName = src.TitleName
-        m_BaseHeader.Type_Renamed = src.Type_Renamed
+        m_BaseHeader.Type = src.Type
     End Sub
 
     ''' <summary>
@@ -769,12 +769,12 @@ errrtn:
     ''' Takes four comma fields in order; everything left after the fourth comma is the name, so the
     ''' name may contain commas and escaped line breaks.
     ''' </summary>
-    Sub SetSwitchTbl(ByRef tbl As SWITCH_VALUE, ByRef str_Renamed As String)
-        tbl.pos = GetNextParam(str_Renamed)
-        tbl.size = GetNextParam(str_Renamed)
-        tbl.Value = GetNextParam(str_Renamed)
-        tbl.Default_Renamed = GetNextParam(str_Renamed)
-        tbl.Name = RestoreCRLF(str_Renamed)
+    Sub SetSwitchTbl(ByRef tbl As SWITCH_VALUE, ByRef strLine As String)
+        tbl.pos = GetNextParam(strLine)
+        tbl.size = GetNextParam(strLine)
+        tbl.Value = GetNextParam(strLine)
+        tbl.Default = GetNextParam(strLine)
+        tbl.Name = RestoreCRLF(strLine)
     End Sub
 
     ''' <summary>

@@ -72,7 +72,7 @@ Module [Type]
 	
     Structure HEADER									 '機能項目ヘッダー情報
         Dim Title As Short
-        Dim Type_Renamed As Short
+        Dim [Type] As Short
         Dim PrnDate As Short
         Dim FileName As Short
         Dim Page As Short
@@ -120,15 +120,15 @@ Module [Type]
 		Dim MonInfo As Short
 		Dim UserPrm As Short
 		Dim Name As Short
-		Dim Switch_Renamed As Short
+		Dim Switch As Short
 		Dim Unit As Short
-		Dim Default_Renamed As Short
+		Dim [Default] As Short
 		Dim Comment As Short
 	End Structure
 	
 	Structure REPLACER_RESULT_F
         Dim HEADER_DRIVEINFO As REPLACER_RESULT_DRIVEINFO
-		Dim HEADER_Renamed As REPLACER_RESULT_LIST
+		Dim Header As REPLACER_RESULT_LIST
 		Dim ReplacerResultNum As Short
 		''' <summary>
 		''' The array starts as Nothing and must be ReDim'd before use. Nothing in this structure
@@ -166,7 +166,7 @@ Module [Type]
 	Structure SWITCH_NAME
 		Dim No As String
 		Dim Value As String
-		Dim Default_Renamed As String
+		Dim [Default] As String
 		Dim Name As String
 	End Structure
 	
@@ -182,7 +182,7 @@ Module [Type]
 		Dim pos As String
 		Dim size As String
 		Dim Value As String
-		Dim Default_Renamed As String
+		Dim [Default] As String
 		Dim Name As String
 	End Structure
 	
@@ -222,15 +222,15 @@ Module [Type]
         Dim DataDate As Short
         Dim UserPrm As Short
         Dim Name As Short
-        Dim Switch_Renamed As Short
+        Dim Switch As Short
         Dim Unit As Short
-        Dim Default_Renamed As Short
+        Dim [Default] As Short
         Dim Comment As Short
         Dim OverlapData As Short
     End Structure
 	
 	Structure USER_COMPARE_G
-        Dim HEADER_Renamed As USER_COMPARE_LIST
+        Dim Header As USER_COMPARE_LIST
 		Dim CompareNum As Short
 		''' <summary>
 		''' ComparePrm starts as Nothing. CompareNum is a separate field that is not kept in step
@@ -267,9 +267,9 @@ Module [Type]
 	
 	Structure USER_OPTION
 		Dim Name As Short
-		Dim Switch_Renamed As Short
+		Dim Switch As Short
 		Dim Unit As Short
-		Dim Default_Renamed As Short
+		Dim [Default] As Short
 		Dim Comment As Short
 	End Structure
 	
@@ -293,7 +293,7 @@ Module [Type]
 	
 	Structure USER_VALUE
 		Dim Value As String
-		Dim Default_Renamed As String
+		Dim [Default] As String
 		Dim Unit As String
 	End Structure
 End Module

@@ -213,7 +213,7 @@ Public Class rptWellaVia
 			Select Case m_strExecModule
 				Case "User"
 					blocks.Add(conRptUserPrm)
-					If .UserOption.Switch_Renamed <> 0 And m_FileUserPrm.SwitchNum > 0 Then blocks.Add(conRptUserSwitch)
+					If .UserOption.Switch <> 0 And m_FileUserPrm.SwitchNum > 0 Then blocks.Add(conRptUserSwitch)
 					If .UserOption.Comment <> 0 Then blocks.Add(conRptUserComment)
 				Case "Trace"
 					blocks.Add(conRptTraceGraph)
@@ -223,7 +223,7 @@ Public Class rptWellaVia
 					If .TraceOption.DataDate <> 0 Then blocks.Add(conRptDataDate)
 					If .TraceOption.UserPrm <> 0 Then
 						blocks.Add(conRptUserPrm)
-						If .TraceOption.Switch_Renamed <> 0 And m_FileUserPrm.SwitchNum > 0 Then blocks.Add(conRptUserSwitch)
+						If .TraceOption.Switch <> 0 And m_FileUserPrm.SwitchNum > 0 Then blocks.Add(conRptUserSwitch)
 					End If
 					If .TraceOption.Comment <> 0 Then blocks.Add(conRptUserComment)
 				Case "UserCompare"
@@ -248,11 +248,11 @@ Public Class rptWellaVia
 		If m_strExecModule = "Trace" Then
 			bName = m_FilePrintOption.TraceOption.Name <> 0
 			bUnit = m_FilePrintOption.TraceOption.Unit <> 0
-			bDefault = m_FilePrintOption.TraceOption.Default_Renamed <> 0
+			bDefault = m_FilePrintOption.TraceOption.Default <> 0
 		Else
 			bName = m_FilePrintOption.UserOption.Name <> 0
 			bUnit = m_FilePrintOption.UserOption.Unit <> 0
-			bDefault = m_FilePrintOption.UserOption.Default_Renamed <> 0
+			bDefault = m_FilePrintOption.UserOption.Default <> 0
 		End If
 		Dim cols As New System.Collections.Generic.List(Of Short)
 		cols.Add(IDS_PRNEXE_FRM_PRMLIST_NO)
@@ -279,7 +279,7 @@ Public Class rptWellaVia
 								Case IDS_PRNEXE_FRM_PRMLIST_NAME : cells.Add(.UserName.Name)
 								Case IDS_PRNEXE_FRM_PRMLIST_SETTINGVALUE : cells.Add(.UserValue.Value)
 								Case IDS_PRNEXE_FRM_PRMLIST_UNIT : cells.Add(.UserValue.Unit)
-								Case IDS_PRNEXE_FRM_PRMLIST_DEFAULT : cells.Add(.UserValue.Default_Renamed)
+								Case IDS_PRNEXE_FRM_PRMLIST_DEFAULT : cells.Add(.UserValue.Default)
 							End Select
 						Next
 						AddRow(RowKind.Data, widths, cells.ToArray())
@@ -291,9 +291,9 @@ Public Class rptWellaVia
 				AddRow(RowKind.Header, widths, Strings(New Short() {IDS_PRNEXE_FRM_PRMLIST_NO, IDS_PRNEXE_FRM_PRMLIST_NAME, IDS_PRNEXE_FRM_PRMLIST_SETTINGVALUE, IDS_PRNEXE_FRM_PRMLIST_DEFAULT}))
 				For i As Short = 0 To m_FileUserPrm.SwitchNum - 1
 					With m_FileUserPrm.SwitchPrm(i)
-						AddRow(RowKind.Data, widths, New String() {.SwitchName.No, .SwitchName.Name, .SwitchName.Value, .SwitchName.Default_Renamed})
+						AddRow(RowKind.Data, widths, New String() {.SwitchName.No, .SwitchName.Name, .SwitchName.Value, .SwitchName.Default})
 						For Each sw As SWITCH_VALUE In New SWITCH_VALUE() {.Switch0Value, .Switch1Value, .Switch2Value, .Switch3Value}
-							AddRow(RowKind.Data, widths, New String() {sw.pos, "  " & sw.Name, sw.Value, sw.Default_Renamed})
+							AddRow(RowKind.Data, widths, New String() {sw.pos, "  " & sw.Name, sw.Value, sw.Default})
 						Next
 					End With
 				Next
@@ -350,7 +350,7 @@ Public Class rptWellaVia
 			Case conRptUserCompare
 				Dim widths() As Single = {0.6!, 2.07!, 1.0!, 0.6!, 1.4!, 0.6!}
 				AddTitle(m_strStringRes(IDS_PRNEXE_FRM_COMPARE_TITLE))
-				With m_FileUserCompare.HEADER_Renamed
+				With m_FileUserCompare.Header
 					AddRow(RowKind.Header, widths, New String() {.Number, .Name, .Value, .Unit, .DriveValue, .DriveUnit})
 				End With
 				For i As Short = 0 To m_FileUserCompare.CompareNum - 1
@@ -529,7 +529,7 @@ Public Class rptWellaVia
 		lblHdrTitle.Text = m_BaseHeader.TitleName
 		lblHdrTitle.Visible = (m_BaseHeader.Title <> 0)
 		lblHdrType.Text = m_FileHeader.MechaInfo
-		lblHdrType.Visible = (m_BaseHeader.Type_Renamed <> 0)
+		lblHdrType.Visible = (m_BaseHeader.Type <> 0)
 		lblHdrDate.Text = m_strStringRes(IDS_PRNEXE_FRM_HEADER_PRINTDATE) & " " & m_strPrintDate
 		lblHdrDate.Visible = (m_BaseHeader.PrnDate <> 0)
 		lblHdrFile.Text = m_strStringRes(IDS_PRNEXE_FRM_HEADER_FILENAME) & " " & m_FileHeader.File

@@ -20,7 +20,7 @@ Public Class FileModuleTests
 
         Load("UserCompare.tmp")
         Assert.NotEqual(0, SetDataTbl_UserCompare())
-        Assert.Equal("Drive value", m_FileUserCompare.HEADER_Renamed.DriveValue)
+        Assert.Equal("Drive value", m_FileUserCompare.Header.DriveValue)
         Assert.Equal("50.0", m_FileUserCompare.ComparePrm(1).CompareValue.DriveValue)
 
         Load("ReplacerResult.tmp")

@@ -104,7 +104,7 @@ Public Class PrintSettingTests
         Assert.Equal(0S, m_FilePrintOption.UserHeader.Page)
         p.chkItemUser(2).CheckState = CheckState.Unchecked
         Assert.Equal(0S, m_FilePrintOption.UserOption.Unit)
-        Assert.Equal(1S, m_FilePrintOption.UserOption.Default_Renamed)
+        Assert.Equal(1S, m_FilePrintOption.UserOption.Default)
         p.txtTitle.Text = "Short title"
         Assert.Equal("Short title", m_FilePrintOption.UserHeader.TitleName)
     End Sub
@@ -127,7 +127,7 @@ Public Class PrintSettingTests
         Assert.Equal(1S, m_FilePrintOption.TraceOption.UserPrm)
         Assert.True(p.chkItemUser(4).Enabled)
         p.chkItemUser(4).CheckState = CheckState.Checked
-        Assert.Equal(1S, m_FilePrintOption.TraceOption.Default_Renamed)
+        Assert.Equal(1S, m_FilePrintOption.TraceOption.Default)
         p.chkItemEtc.CheckState = CheckState.Unchecked
         Assert.Equal(0S, m_FilePrintOption.TraceOption.Comment)
     End Sub
@@ -140,7 +140,7 @@ Public Class PrintSettingTests
         Assert.Equal(0S, m_FilePrintOption.ReplacerResultHeader.PrnDate)
         Assert.Equal(0S, m_FilePrintOption.ReplacerResultHeader.Page)
         f.InfUserCompare.chkHeader(1).CheckState = CheckState.Unchecked
-        Assert.Equal(0S, m_FilePrintOption.UserCompareHeader.Type_Renamed)
+        Assert.Equal(0S, m_FilePrintOption.UserCompareHeader.Type)
     End Sub
 
     <Fact>
@@ -150,7 +150,7 @@ Public Class PrintSettingTests
         p.chkFooter.CheckState = CheckState.Unchecked
         p.chkHeader(1).CheckState = CheckState.Unchecked
         Assert.Equal(1S, m_FilePrintOption.UserHeader.Page)
-        Assert.Equal(1S, m_FilePrintOption.UserHeader.Type_Renamed)
+        Assert.Equal(1S, m_FilePrintOption.UserHeader.Type)
         Dim o As New InfOscilloscope()
         o.chkItemGraph(0).CheckState = CheckState.Unchecked
         Assert.Equal(1S, m_FilePrintOption.OscilloOption.MonInfo)

@@ -41,7 +41,7 @@ Public Class ReportTests
     Public Sub HeaderAndFooterFollowTheOptions()
         Start("UserCompare")
         With m_FilePrintOption.UserCompareHeader
-            .Title = 0 : .Type_Renamed = 0 : .PrnDate = 0 : .FileName = 1 : .Page = 0
+            .Title = 0 : .Type = 0 : .PrnDate = 0 : .FileName = 1 : .Page = 0
         End With
         Dim text As String = PageText(RunReport("UserCompare", False), 0)
         Assert.DoesNotContain("Drive model DM-200", text)
@@ -142,12 +142,12 @@ Public Class ReportTests
             SetDataTbl_Trace()
             ' first: overlap data and comment; second: parameters and their switches
             With m_FilePrintOption.TraceOption
-                .OverlapData = first : .Comment = first : .UserPrm = second : .Switch_Renamed = second
+                .OverlapData = first : .Comment = first : .UserPrm = second : .Switch = second
             End With
         Else
             SetDataTbl_User()
             ' first: switches; second: comment
-            m_FilePrintOption.UserOption.Switch_Renamed = first
+            m_FilePrintOption.UserOption.Switch = first
             m_FilePrintOption.UserOption.Comment = second
         End If
         Dim r As New rptWellaVia()
@@ -164,8 +164,8 @@ Public Class ReportTests
     <InlineData("Trace", 1, 0, 1, "85|86|87|89")>
     Public Sub ParameterColumnsFollowTheOptions(ByVal strModule As String, ByVal name As Short, ByVal unit As Short, ByVal def As Short, ByVal cols As String)
         Start(strModule)
-        m_FilePrintOption.UserOption.Name = name : m_FilePrintOption.UserOption.Unit = unit : m_FilePrintOption.UserOption.Default_Renamed = def
-        m_FilePrintOption.TraceOption.Name = name : m_FilePrintOption.TraceOption.Unit = unit : m_FilePrintOption.TraceOption.Default_Renamed = def
+        m_FilePrintOption.UserOption.Name = name : m_FilePrintOption.UserOption.Unit = unit : m_FilePrintOption.UserOption.Default = def
+        m_FilePrintOption.TraceOption.Name = name : m_FilePrintOption.TraceOption.Unit = unit : m_FilePrintOption.TraceOption.Default = def
         If strModule = "User" Then m_FilePrintOption.TraceOption.Name = 1 - name Else m_FilePrintOption.UserOption.Name = 1 - name
         Assert.Equal(cols, String.Join("|", Array.ConvertAll(New rptWellaVia().PrmColumns(), Function(c) c.ToString())))
     End Sub

@@ -5,7 +5,7 @@ Imports WellaVia.Type
 ''' Module members are shared and reachable without qualification across the namespace, so each
 ''' field here is a single process-wide copy. Whatever one form writes, every other reader sees.
 ''' </summary>
-Module Public_Renamed
+Module Globals
     '===============================================================================
     '       ÉÇÅ[ÉJÉãïœêî
     '===============================================================================

@@ -34,11 +34,9 @@ Public Class PrintPreview
 		End Select
 
 		With Me.ActRpViewer.Toolbar
-			Dim ft2 As Font
 			Dim i As Integer
 
-			ft2 = Me.ActRpViewer.Toolbar.Font
-			Me.ActRpViewer.Toolbar.Font = New System.Drawing.Font(m_strStringRes(140), ft2.Size)
+			.Font = New System.Drawing.Font(m_strStringRes(140), .Font.Size)
 
 			For i = 0 To .Tools.Count - 1
 				.Tools(i).ToolTip = ""

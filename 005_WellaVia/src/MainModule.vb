@@ -664,7 +664,7 @@ errrtn:
         Dim nTemp As Integer
 
         ' Only application 1 is handled; any other value ends the program in DspError.
-        If m_application = 1 Then
+        If m_application = conDriveWizardID Then
             'Wizard PlusとWizardの処理分岐はない
             regkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\IXBEZA Electric Corp.\DriveIDE\DWPlus\Setup")
             ' A null char is appended so the InStr cut below finds the end of the value; a

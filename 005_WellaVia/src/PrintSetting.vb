@@ -78,7 +78,7 @@ Friend Class PrintSetting
 
         Dim nType As Short
 		
-		If m_application = 1 And m_strVersion = "100" Then
+		If m_application = conDriveWizardID And m_strVersion = "100" Then
 			' The panels share one location and size, so exactly one is made visible for each
 			' case.
 			Select Case cmbFunc.SelectedIndex
@@ -184,7 +184,7 @@ Friend Class PrintSetting
 		' The combo must be filled before SelectedIndex is set below. Each assignment runs
 		' cmbFunc_SelectedIndexChanged, which picks the visible panel.
 		Call InitialCombo()
-		If m_application = 1 Then
+		If m_application = conDriveWizardID Then
 			Select Case m_strExecModule
 				Case "User"
 					cmbFunc.SelectedIndex = 0
@@ -296,7 +296,7 @@ Friend Class PrintSetting
 		Dim nType As Short
 
 		cmbFunc.Items.Clear()
-		If m_application = 1 And m_strVersion = "100" Then
+		If m_application = conDriveWizardID And m_strVersion = "100" Then
 			' These four entries replace the designer's list, so indices 0 to 3 match the cases in
 			' cmbFunc_SelectedIndexChanged.
 			strList = New Object() {m_strStringRes(16), m_strStringRes(17), m_strStringRes(143), m_strStringRes(144)}

@@ -37,7 +37,7 @@ Module Globals
     Public m_strBuff() As String
     ''' <summary>
     ''' Typed as Object, so with Option Strict Off its members are bound late. A misspelled or
-    ''' absent member fails at run time, not at compile time. m_nDispForm behaves the same way.
+    ''' absent member fails at run time, not at compile time. m_objDispForm behaves the same way.
     ''' </summary>
     Public m_objWellaVia As Object
     Public m_strObjTbl() As String  '----- ÉIÉuÉWÉFÉNÉgÑﬁ -----
@@ -74,7 +74,7 @@ Module Globals
     Public m_nPrintComp As Short
     'å≥ÉtÉ@ÉCÉãÇÃTocèëÇ´ÇÍÉGÉâÅ[ëŒçÙ '00/12/08
     Public m_strTOC As String   'îÕàÕÅÃÉQÅ[ÉgÉåÉTÉuÉäÅ[É_ÉCÉAÉçÉOÇí«â¡ 01/07/05
-    Public m_nDispForm As Object
+    Public m_objDispForm As Object
     Public m_PreviewInstance As PrintPreview
 
     '===============================================================================

@@ -65,7 +65,7 @@ Module MainModule
 
         m_PreviewInstance = New PrintPreview()
 
-        m_nDispForm = PrintSetting.DefInstance
+        m_objDispForm = PrintSetting.DefInstance
 
         Call DispForm()
     End Sub
@@ -778,12 +778,12 @@ errrtn:
     End Sub
 
     ''' <summary>
-    ''' Each pass shows the form modally again; the loop ends only when m_nDispForm becomes Nothing.
+    ''' Each pass shows the form modally again; the loop ends only when m_objDispForm becomes Nothing.
     ''' </summary>
     Private Sub DispForm()
 
-        While Not Object.Equals(m_nDispForm, Nothing)     ' 終了ボタン
-            m_nDispForm.ShowDialog()
+        While Not Object.Equals(m_objDispForm, Nothing)     ' 終了ボタン
+            m_objDispForm.ShowDialog()
         End While
 
         Call EndPG()

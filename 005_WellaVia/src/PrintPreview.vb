@@ -19,7 +19,7 @@ Public Class PrintPreview
 		Me.Text = m_strStringRes(145)
 
         ' Cleared so that closing the preview any other way leaves no form to show next.
-        m_nDispForm = Nothing
+        m_objDispForm = Nothing
 
 		' Any other module name leaves the header unchanged.
 		Select Case m_strExecModule
@@ -86,7 +86,7 @@ Public Class PrintPreview
 			Case 999    '印刷ダイアログ
 				Me.Close()
                 ' PrintSetting is recorded only on this path.
-                m_nDispForm = PrintSetting.DefInstance
+                m_objDispForm = PrintSetting.DefInstance
 			Case &H14D  'ダイレクト印刷
 				Call PrintReport()
 				Me.Close()

@@ -153,7 +153,7 @@ Friend Class PrintSetting
             Call EndPG()
         Else
             Me.Close()
-            m_nDispForm = m_PreviewInstance
+            m_objDispForm = m_PreviewInstance
         End If
 
 	End Sub
@@ -168,7 +168,7 @@ Friend Class PrintSetting
 			HelpProv.SetShowHelp(Me, True)
 		End If
 		
-		m_nDispForm = Nothing
+		m_objDispForm = Nothing
 		If m_FilePrintOption.Cover Then
 			chkCover.CheckState = 1
 			If m_FilePrintOption.SelectCover > 0 Then

@@ -82,7 +82,7 @@ Public Class PrintSettingTests
         Dim f As PrintSetting = Show("User")
         f.InfUser.chkItemEtc.CheckState = CheckState.Checked
         f.cmdOK.PerformClick()
-        Assert.Same(m_PreviewInstance, m_nDispForm)
+        Assert.Same(m_PreviewInstance, m_objDispForm)
         Private_("InitialPrintOption")
         Assert.Equal(0S, m_FilePrintOption.UserOption.Comment)
         Assert.NotEqual(0, Private_("ReadPrintOption"))
